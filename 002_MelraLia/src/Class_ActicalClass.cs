@@ -14,7 +14,7 @@ namespace MelraLia
     [Guid("31ECF098-A055-4ACA-BAFD-F65F189F3509")]
     [ClassInterface(((short) 0))]
     [ComSourceInterfaces("MelraLia.__Class_Actical\0\0")]
-    public class Class_ActicalClass : _Class_Actical, Class_Actical, __Class_Actical_Event
+    public class Class_ActicalClass : _Class_Actical, Class_Actical
     {
         /// <summary>
         /// Each getter and setter pair shares one DispId, so late-bound callers see a single

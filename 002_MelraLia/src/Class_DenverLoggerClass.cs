@@ -14,7 +14,7 @@ namespace MelraLia
     [ComSourceInterfaces("MelraLia.__Class_DenverLogger\0\0")]
     [TypeLibType(TypeLibTypeFlags.FCanCreate)]
     [ClassInterface(ClassInterfaceType.None)]
-    public class Class_DenverLoggerClass : _Class_DenverLogger, Class_DenverLogger, __Class_DenverLogger_Event
+    public partial class Class_DenverLoggerClass : Class_DenverLogger
     {
         /// <summary>
         /// Changing a DispId, GUID or signature here breaks the binding to the registered

@@ -13,7 +13,7 @@ namespace MelraLia
     [Guid("CD7F7476-669C-430E-9927-206E67925D8C")]
     [TypeLibType(TypeLibTypeFlags.FCanCreate)]
     [ClassInterface(ClassInterfaceType.None)]
-    public class Class_MainClass : _Class_Main, Class_Main
+    public class Class_MainClass : Class_Main
     {
         [DispId(1745027077)]
         public virtual extern short MaxCommunicationRetries { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] [param: In, Out] set; }

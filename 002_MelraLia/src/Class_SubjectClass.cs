@@ -10,7 +10,7 @@ namespace MelraLia
     [Guid("53D98226-6196-4678-A29A-46A00E217455")]
     [TypeLibType(TypeLibTypeFlags.FCanCreate)]
     [ClassInterface(ClassInterfaceType.None)]
-    public class Class_SubjectClass : _Class_Subject, Class_Subject
+    public partial class Class_SubjectClass : Class_Subject
     {
         /// <summary>
         /// Float values cross as 32-bit singles, with the same DispId rules as the other wrappers.
