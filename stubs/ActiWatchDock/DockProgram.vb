@@ -66,12 +66,14 @@ Module DockProgram
         Return CInt(Math.Max(0, Math.Min(room, Math.Floor((Now - start).TotalSeconds / epochSeconds))))
     End Function
 
-    ''' <summary>The memory image byte at addr: a 128-byte header with the subject line, then one activity byte per epoch,
-    ''' higher by day than by night; erased memory reads FF.</summary>
+    ''' <summary>The memory image byte at addr: a 128-byte header with the subject line, then one activity byte per epoch
+    ''' (those listed in the state's Data, hex, first; then higher by day than by night); erased memory reads FF.</summary>
     Function MemoryByte(ByVal st As Dictionary(Of String, String), ByVal addr As Integer, ByVal count As Integer) As Byte
         If addr < 128 Then Return If(addr < st("Subject").Length, CByte(AscW(st("Subject")(addr)) And &HFF), CByte(0))
         Dim i = addr - 128
         If i >= count Then Return &HFF
+        Dim data = If(st.ContainsKey("Data"), st("Data").Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries), New String() {})
+        If i < data.Length Then Return Convert.ToByte(data(i), 16)
         Dim t = Date.ParseExact(st("Start"), "dd/MM/yy HH:mm", En).AddSeconds(i * CInt(st("Epoch")) * 15)
         Dim noise = CInt((CLng(i) * 2654435761L >> 8) Mod 60)
         Return CByte(noise + If(t.Hour >= 7 AndAlso t.Hour < 22, 40, 0))
@@ -206,7 +208,7 @@ Module DockProgram
         End Function
 
         ''' <summary>Sends 4096 bytes of memory from addr at 4800 baud once the host's line is at 4800; watch types 96 and up
-        ''' add the page's 16-bit sum big-endian (sent wrong while CorruptTransfers counts down).</summary>
+        ''' add the page's 16-bit sum big-endian. While CorruptTransfers counts down, line noise changes one byte of the page.</summary>
         Private Sub SendPage(ByVal st As Dictionary(Of String, String), ByVal addr As Integer, ByVal count As Integer)
             Dim page(4095) As Byte, sum = 0
             For i = 0 To 4095
@@ -215,12 +217,12 @@ Module DockProgram
             Next
             Dim data As New List(Of Byte)(page)
             If CInt(st("Type").Substring(1, 2)) >= 96 Then
-                If CInt(st("CorruptTransfers")) > 0 Then
-                    st("CorruptTransfers") = (CInt(st("CorruptTransfers")) - 1).ToString()
-                    SaveState(st)
-                    sum += 1
-                End If
                 data.Add(CByte(sum >> 8 And &HFF)) : data.Add(CByte(sum And &HFF))
+            End If
+            If CInt(st("CorruptTransfers")) > 0 Then
+                st("CorruptTransfers") = (CInt(st("CorruptTransfers")) - 1).ToString()
+                SaveState(st)
+                data(130) = data(130) Xor CByte(&H55)
             End If
             Dim waitUntil = Now.AddSeconds(10)
             Do While hostBaud <> 4800 AndAlso Now < waitUntil
