@@ -77,4 +77,78 @@ Public Class ActiWatchTests
         Dim start = Date.ParseExact(info.StartDate & " " & info.StartTime, "MM/dd/yy HH:mm", En)
         Assert.InRange((Now - start).TotalMinutes, 60, 62)
     End Sub
+
+    ''' <summary>Bytes go through the compression table: 0-32 step 1, then the step grows by 1 every 32; 254 marks -32767;
+    ''' every count is then scaled by 128/255.</summary>
+    <Fact>
+    Public Sub DownloadActivityAndChannel_CompressionTable()
+        Watch(6, "Data=00,01,20,21,22,FE")
+        Dim info As New WatchInfo, data(0) As Integer, n As Integer, ch(0) As Single
+        Assert.True(rd.ReadDataUnCompressed(info, data, n), rd.GetErrorMsg())
+        Assert.Equal({0, 1, 16, 17, 18, -16448}, data.Take(n).ToArray())
+        Assert.True(rd.ReadDataChannel(1, info, ch, n), rd.GetErrorMsg())
+        Assert.Equal(New Single() {0, 1, 16, 17, 18, -16448}, ch.Take(n).ToArray())
+        Assert.True(rd.ReadDataChannel(2, info, ch, n))
+        Assert.Equal(0, n)
+    End Sub
+
+    ''' <summary>A page whose checksum does not match (line noise) is read again; the samples are those of the good read.</summary>
+    <Fact>
+    Public Sub PageChecksumMismatchIsReadAgain()
+        Watch(6, "Data=00,01,20,21,22,FE", "CorruptTransfers=1")
+        Dim info As New WatchInfo, data(0) As Integer, n As Integer
+        Assert.True(rd.ReadDataUnCompressed(info, data, n), rd.GetErrorMsg())
+        Assert.Equal({0, 1, 16, 17, 18, -16448}, data.Take(n).ToArray())
+        Assert.Equal("0", ReadState(dock.State)("CorruptTransfers"))
+    End Sub
+
+    <Fact>
+    Public Sub CancelStopsTheDownload()
+        Watch(6)
+        Dim info As New WatchInfo, data(0) As Integer, n As Integer
+        rd.CancelFlag(True)
+        Assert.False(rd.ReadDataUnCompressed(info, data, n))
+        rd.CancelFlag(False)
+        Assert.True(rd.ReadDataUnCompressed(info, data, n), rd.GetErrorMsg())
+        Assert.Equal(6, n)
+    End Sub
+
+    <Fact>
+    Public Sub StartWatch()
+        Watch(600, "Armed=0")
+        Dim info As New WatchInfo With {.SubjectID = "F9812345", .Epoch = 4, .StartDate = Now.AddMinutes(-3).ToString("MM/dd/yy", En), .StartTime = Now.AddMinutes(-3).ToString("HH:mm", En)}
+        Assert.True(rd.StartWatch(info), rd.GetErrorMsg())
+        Dim back As New WatchInfo
+        Assert.True(rd.ReadInfo(back))
+        Assert.Equal({info.StartDate, info.StartTime}, {back.StartDate, back.StartTime})
+        Assert.InRange(back.SampleCount, 2, 4)
+    End Sub
+
+    <Fact>
+    Public Sub ConfigureAndStartWatch()
+        Watch(600)
+        Dim info As New WatchInfo With {.SubjectID = "F9812345", .Age = 37, .Gender = "F", .Epoch = 4, .StartDate = Now.AddDays(1).ToString("MM/dd/yy", En), .StartTime = "08:30"}
+        Assert.True(rd.ConfigureAndStartWatch(info), rd.GetErrorMsg())
+        Dim st = ReadState(dock.State)
+        Assert.Equal({"F9812345        37F", Now.AddDays(1).ToString("dd/MM/yy", En) & " 08:30"}, {st("Subject"), st("Start")})
+        Assert.Equal({37, 0}, {info.Age, info.SampleCount})
+    End Sub
+
+    <Fact>
+    Public Sub ChangeBatteryDate()
+        Watch(5)
+        Assert.True(rd.ChangeBattery("03/15/24"), rd.GetErrorMsg())
+        Assert.Equal("15/03/24", ReadState(dock.State)("Battery"))
+    End Sub
+
+    ''' <summary>***C errors: a start date out of range and a subject line too short set the parse-error flag.</summary>
+    <Theory>
+    <InlineData("Start=32/13/05 08:30", "Invalid Start Date")>
+    <InlineData("Subject=M", "Configuration data corrupted")>
+    Public Sub ConfigurationErrors(ByVal bad As String, ByVal message As String)
+        Watch(5, bad)
+        Assert.False(rd.ReadInfo(New WatchInfo))
+        Assert.True(rd.bParseError())
+        Assert.Contains(message, rd.GetErrorMsg())
+    End Sub
 End Class

@@ -579,7 +579,6 @@ Public Class Actiwatch
             ReDim bytarray2(255)
 
 
-retry:
 
             For j = 0 To 15
 
@@ -594,6 +593,8 @@ retry:
                 s = s & x
 
                 nRetries = 0
+                Dim nPageCount As Integer = nCount, nPageStart As Integer = nStartingIndex
+retry:
 
                 ClearBuffer()
                 m_CommPort.InBufferCount = 0
@@ -704,7 +705,7 @@ retry:
                             bytarray2 = New Byte(0) {}
                             Throw New Exception("Fatal Checksum error.")
                         Else
-                            GoTo retry
+                            nCount = nPageCount : nStartingIndex = nPageStart : GoTo retry
                         End If
                     End If
                 End If

@@ -2,7 +2,8 @@
 ' The "serial line" is a TCP connection to 127.0.0.1; which endpoint CommPort n means is the setting
 ' MSCOMM_PORT<n> ("host:port"; environment variable first, then appSettings; default 127.0.0.1:47000+n).
 ' On the wire each side sends its line speed as FF 42 b3 b2 b1 b0 (big-endian baud) and doubles data bytes FF;
-' bytes sent at a speed other than this end's Settings are lost, as on a real line.
+' bytes sent at a speed other than this end's Settings are lost, as on a real line. A full input buffer holds the
+' sender back (the TCP window serves as flow control).
 Imports System.Configuration
 Imports System.Net.Sockets
 Imports System.Threading
@@ -131,9 +132,10 @@ Public Class MSCommClass
                     End If
                 End If
                 If peerBaud <> baud OrElse (NullDiscard AndAlso b = 0) Then Continue Do
-                SyncLock buffer
-                    If buffer.Count < InBufferSize Then buffer.Enqueue(CByte(b))
-                End SyncLock
+                Do While InBufferCount >= InBufferSize AndAlso client Is c
+                    Thread.Sleep(1)
+                Loop
+                SyncLock buffer : buffer.Enqueue(CByte(b)) : End SyncLock
             Loop
         Catch ex As Exception
         End Try
