@@ -152,3 +152,101 @@ Public Class ActiWatchTests
         Assert.Contains(message, rd.GetErrorMsg())
     End Sub
 End Class
+
+<CollectionDefinition("Forms", DisableParallelization:=True)>
+Public Class FormsCollection
+End Class
+
+<Collection("Forms")>
+Public Class AX3Tests
+    Implements IDisposable
+    Private ReadOnly state As String = Path.GetTempFileName()
+    Private ReadOnly rd As New Reader.Reader
+    Private ReadOnly t0 As Date = Date.Today.AddMinutes(Math.Floor((Now - Date.Today).TotalMinutes) - 10)
+
+    Public Sub New()
+        Environment.SetEnvironmentVariable("OMAPI_STATE", state)
+    End Sub
+
+    ''' <summary>AX3 number 42, recording since t0 (10 minutes ago) with the given per-minute swings, then the reader opened.</summary>
+    Private Sub Device(ParamArray more() As String)
+        WriteState(state, {"Plugged=1", "Id=42", "SessionId=42", "RecordingFrom=" & t0.ToString("s"), "Motion=1,0.5,1.5,0"}.Concat(more).ToArray())
+        rd.SetWatchType("AX3")
+        rd.OpenReader(0)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        rd.CloseReader()
+        File.Delete(state)
+    End Sub
+
+    ''' <summary>The centred dialog waits while the AX3 is unplugged and closes by itself once it is plugged in.</summary>
+    <Fact>
+    Public Sub WaitForDeviceShowsTheDialogUntilPluggedIn()
+        Device("Plugged=0")
+        Assert.False(rd.IsWatchOnReader())
+        Dim seen = False, ticks = 0
+        Using owner As New Form, poll As New Windows.Forms.Timer With {.Interval = 200}
+            AddHandler poll.Tick, Sub()
+                                      ticks += 1
+                                      seen = seen Or Application.OpenForms.OfType(Of ThreadedCenteredMessageBox.frmWaitWatch)().Any(Function(f) f.Visible)
+                                      If ticks = 5 Then File.WriteAllText(state, File.ReadAllText(state).Replace("Plugged=0", "Plugged=1"))
+                                  End Sub
+            owner.Show()
+            poll.Start()
+            Assert.Equal(MsgBoxResult.Ok, rd.WaitForDeviceOrCancel(owner, "Attach the AX3 watch to the USB cable.", MsgBoxStyle.OkCancel, "No Watch"))
+        End Using
+        Assert.True(seen)
+        Assert.True(ticks >= 5)
+        Assert.True(rd.IsWatchOnReader())
+    End Sub
+
+    <Fact>
+    Public Sub ReadInfo()
+        Device()
+        Dim info As New WatchInfo
+        Assert.True(rd.ReadInfo(info), rd.GetErrorMsg())
+        Assert.Equal({"X00042", "X00042", "00042", t0.ToString("MM/dd/yy", En), t0.ToString("HH:mm", En)}, {info.UnitID, info.SubjectID, info.SerialNumber, info.StartDate, info.StartTime})
+        Assert.Equal({11, 430, 85, 4}, {info.SampleCount, info.BatteryLife, info.BatteryPercent, info.Epoch})
+        Assert.True(rd.IsPortAvailable(0))
+    End Sub
+
+    ''' <summary>One activity value per minute: the mean over the minute's samples of |length - 1 g| (under 0.2 g counts 0)
+    ''' times 10000; a minute with a swing of 1 g on every other sample gives (sqrt 2 - 1) / 2. Minutes the device did not
+    ''' record are filled with 0 and temperature -99999.</summary>
+    <Fact>
+    Public Sub DownloadPerMinuteWithGapsFilled()
+        Device("Pauses=" & t0.AddMinutes(2).ToString("s") & "+3")
+        Dim info As New WatchInfo, data(0) As Integer, n As Integer, temp(0) As Single
+        Assert.True(rd.ReadDataUnCompressed(info, data, n), rd.GetErrorMsg())
+        Assert.True(rd.ReadDataChannel(4, info, temp, n), rd.GetErrorMsg())
+        Assert.Equal({2071, 0, 0, 0, 0, 0, 4014, 0, 2071, 0}, data.Take(10).ToArray())
+        Assert.Equal({False, False, True, True, True, False, False, False, False, False}, temp.Take(10).Select(Function(v) v = -99999).ToArray())
+        Assert.InRange(temp(0), 27000, 31000)
+        Assert.Equal(11, temp.Length)
+    End Sub
+
+    <Fact>
+    Public Sub StartWatchAndTurnOff()
+        Device("SessionId=0")
+        Assert.True(rd.StartWatch(New WatchInfo), rd.GetErrorMsg())
+        Dim st = ReadState(state)
+        Assert.Equal({"42", "2013", "0", "25", "4"}, {st("SessionId"), st("LockCode"), st("DelayStart"), st("Rate"), st("Range")})
+        Assert.InRange((Now - Date.Parse(st("RecordingFrom"))).TotalSeconds, 0, 5)
+        rd.TurnOff()
+        Assert.Equal({UInteger.MaxValue.ToString(), "OM_LED_OFF"}, {ReadState(state)("DelayStart"), ReadState(state)("Led")})
+    End Sub
+
+    ''' <summary>A device locked with the code the program uses is unlocked and configured after its self-test; one locked
+    ''' with another code is refused.</summary>
+    <Fact>
+    Public Sub ConfigureAndStartWatchUnlocksAndSelfTests()
+        Device("LockCode=2013", "ClockOffsetSeconds=-3600")
+        Assert.True(rd.ConfigureAndStartWatch(New WatchInfo), rd.GetErrorMsg())
+        Assert.InRange(CInt(ReadState(state)("ClockOffsetSeconds")), -2, 2)
+        rd.CloseReader()
+        Device("LockCode=1111")
+        Assert.False(rd.ConfigureAndStartWatch(New WatchInfo))
+        Assert.Equal("Device is locked", rd.GetErrorMsg())
+    End Sub
+End Class

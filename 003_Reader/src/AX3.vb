@@ -232,10 +232,10 @@ Public Class AX3
                 Do While getAccSample(lDate, nData, nTemp)
                     Dim span As TimeSpan = lDate - mDate
                     ' Fills gaps so that each list index stays one minute after the previous one.
-                    ' Each filler advances mDate by a minute until the span is one minute or less.
+                    ' mDate is the minute expected next; each filler advances it until it reaches lDate.
                     ' Hours and Days are tested because Minutes is only the minute component.
                     ' Seconds are ignored.
-                    While ((span.Minutes > 1) Or (span.Hours > 0) Or (span.Days > 0))
+                    While ((span.Minutes > 0) Or (span.Hours > 0) Or (span.Days > 0))
                         Accel.Add(0)
                         ' -99999 marks a minute that has no temperature reading.
                         Temp.Add(-99999)
@@ -535,6 +535,7 @@ Public Class AX3
 
     Public Function IsPortAvailable(ByVal p As Integer) As Boolean
         If disposed = 1 Then
+            Return True
         Else
             Return False
         End If

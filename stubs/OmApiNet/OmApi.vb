@@ -42,7 +42,7 @@ Public Class OmApi
     Private Shared ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
 
     Private Shared deviceCb As OmDeviceCallback, logCb As OmLogCallback
-    Private Shared watcher As Thread, running As Boolean, reportedPlugged As Boolean, unlockedThisAttach As Boolean
+    Private Shared watcher As Thread, running As Boolean, reportedPlugged As Boolean, locked As Boolean
     Private Shared ReadOnly gate As New Object()
 
     Private Shared Function StatePath() As String
@@ -57,7 +57,7 @@ Public Class OmApi
             {"Plugged", "1"}, {"Id", "12345"}, {"SessionId", "0"}, {"LockCode", "0"}, {"Firmware", "45"}, {"Hardware", "17"},
             {"BatteryLevel", "85"}, {"BatteryHealth", "120"}, {"ClockOffsetSeconds", "0"}, {"Rate", "25"}, {"Range", "8"},
             {"RecordingFrom", Now.AddMinutes(-30).ToString("s", Inv)}, {"DelayStart", "0"}, {"DelayStop", NEVER.ToString()},
-            {"Pauses", ""}, {"Metadata", ""}, {"Led", "OM_LED_OFF"}}
+            {"Pauses", ""}, {"Motion", "0.2,1,0.5,0,1.5"}, {"Metadata", ""}, {"Led", "OM_LED_OFF"}}
         Dim p = StatePath()
         If File.Exists(p) Then
             For Each line In File.ReadAllLines(p)
@@ -80,7 +80,7 @@ Public Class OmApi
             If Not running Then Return OM_E_NOT_STARTED
             Dim st = Load()
             If Not reportedPlugged OrElse CInt(st("Id")) <> id Then Return OM_E_NO_DEVICE
-            If write AndAlso st("LockCode") <> "0" AndAlso Not unlockedThisAttach Then Return OM_E_LOCKED
+            If write AndAlso locked Then Return OM_E_LOCKED
             Dim r = f(st)
             If write Then Save(st)
             Return r
@@ -138,7 +138,7 @@ Public Class OmApi
                 Dim st = Load()
                 plugged = st("Plugged") = "1" : id = CInt(st("Id"))
                 changed = plugged <> reportedPlugged
-                If changed Then reportedPlugged = plugged : unlockedThisAttach = False
+                If changed Then reportedPlugged = plugged : locked = st("LockCode") <> "0"
             End SyncLock
             If changed Then
                 If logCb IsNot Nothing Then logCb(IntPtr.Zero, "Device " & id & If(plugged, " attached", " removed"))
@@ -163,14 +163,14 @@ Public Class OmApi
         End SyncLock
     End Function
     Public Shared Function OmIsLocked(ByVal id As Integer, ByRef hasLock As Integer) As Integer
-        Dim r = Dev(id, False, Function(st) If(st("LockCode") <> "0" AndAlso Not unlockedThisAttach, 1, 0))
+        Dim r = Dev(id, False, Function(st) If(locked, 1, 0))
         If r >= 0 Then hasLock = r : Return OM_OK
         Return r
     End Function
     Public Shared Function OmUnlock(ByVal id As Integer, ByVal code As UShort) As Integer
         Return Dev(id, False, Function(st)
                                   If st("LockCode") <> "0" AndAlso st("LockCode") <> code.ToString() Then Return OM_E_LOCKED
-                                  unlockedThisAttach = True : Return OM_OK
+                                  locked = False : Return OM_OK
                               End Function)
     End Function
     ''' <summary>Sets the lock code; it locks the device from its next attach on.</summary>
@@ -211,7 +211,8 @@ Public Class OmApi
     Public Shared Function OmGetAccelerometer(ByVal id As Integer, ByRef x As Integer, ByRef y As Integer, ByRef z As Integer) As Integer
         Dim v As Short() = Nothing
         Dim r = Dev(id, False, Function(st)
-                                   v = Sample(DeviceNow(st)) : Return OM_OK
+                                   Dim first, last As Date
+                                   Span(st, first, last) : v = Sample(Motion(st), first, DeviceNow(st), 0) : Return OM_OK
                                End Function)
         If r >= 0 Then x = v(0) : y = v(1) : z = v(2)
         Return r
@@ -273,12 +274,14 @@ Public Class OmApi
         Return New Date(OM_DATETIME_YEAR(t), OM_DATETIME_MONTH(t), OM_DATETIME_DAY(t), OM_DATETIME_HOURS(t), OM_DATETIME_MINUTES(t), OM_DATETIME_SECONDS(t))
     End Function
 
-    ''' <summary>Acceleration at a moment in 1/256 g: 1 g down plus a 1 Hz swing whose size changes from minute to minute.</summary>
-    Private Shared Function Sample(ByVal t As Date) As Short()
-        Dim minute = t.Ticks \ TimeSpan.TicksPerMinute
-        Dim amp = CDbl((minute * 37) Mod 10) / 10.0
-        Dim phase = t.TimeOfDay.TotalSeconds * 2 * Math.PI
-        Return {CShort(Math.Round(256 * amp * Math.Sin(phase))), CShort(Math.Round(64 * amp * Math.Cos(phase))), CShort(256)}
+    ''' <summary>Acceleration of sample number n in 1/256 g: 1 g down, and on every other sample a sideways swing of the
+    ''' size listed in the state's Motion for the minute (minutes counted from the recording's start, the list repeating).</summary>
+    Private Shared Function Sample(ByVal motion As Double(), ByVal first As Date, ByVal t As Date, ByVal n As Long) As Short()
+        Dim a = motion(CInt(Math.Max(0, (t - first).Ticks \ TimeSpan.TicksPerMinute) Mod motion.Length))
+        Return {CShort(If(n Mod 2 = 0, Math.Round(256 * a), 0)), CShort(0), CShort(256)}
+    End Function
+    Private Shared Function Motion(ByVal st As Dictionary(Of String, String)) As Double()
+        Return st("Motion").Split(","c).Select(Function(v) Double.Parse(v, Inv)).ToArray()
     End Function
 
     ''' <summary>Recorded span on the device clock: from the commit (or the delayed start) to now (or the stop).</summary>
@@ -305,7 +308,7 @@ Public Class OmApi
 
     ''' <summary>An open reader: blocks of up to 120 samples stepping through the recorded span, skipping pauses.</summary>
     Private Class DataReader
-        Public First, NextTime, Last, BlockTime As Date, Rate As Integer
+        Public First, NextTime, Last, BlockTime As Date, Rate As Integer, Motion As Double()
         Public Pauses As New List(Of Tuple(Of Date, Date))
         Public Buffer As IntPtr = Marshal.AllocHGlobal(120 * 6)
         Function Paused(ByVal t As Date) As Boolean
@@ -320,7 +323,7 @@ Public Class OmApi
     Public Shared Function OmReaderOpenDeviceData(ByVal id As Integer) As IntPtr
         Dim rd As New DataReader()
         If Dev(id, False, Function(st)
-                              Span(st, rd.First, rd.Last) : rd.NextTime = rd.First : rd.Rate = CInt(st("Rate"))
+                              Span(st, rd.First, rd.Last) : rd.NextTime = rd.First : rd.Rate = CInt(st("Rate")) : rd.Motion = Motion(st)
                               For Each p In st("Pauses").Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries)
                                   Dim from = Date.Parse(p.Split("+"c)(0), Inv)
                                   rd.Pauses.Add(Tuple.Create(from, from.AddMinutes(CDbl(p.Split("+"c)(1)))))
@@ -355,7 +358,7 @@ Public Class OmApi
         Dim values(120 * 3 - 1) As Short, n = 0
         r.BlockTime = r.NextTime
         Do While n < 120 AndAlso r.NextTime < r.Last AndAlso Not r.Paused(r.NextTime)
-            Array.Copy(Sample(r.NextTime), 0, values, n * 3, 3)
+            Array.Copy(Sample(r.Motion, r.First, r.NextTime, r.NextTime.Ticks \ stepTicks), 0, values, n * 3, 3)
             n += 1 : r.NextTime = r.NextTime.AddTicks(stepTicks)
         Loop
         Marshal.Copy(values, 0, r.Buffer, n * 3)
