@@ -250,3 +250,119 @@ Public Class AX3Tests
         Assert.Equal("Device is locked", rd.GetErrorMsg())
     End Sub
 End Class
+
+Public Class SpectrumTests
+    Implements IDisposable
+    Private ReadOnly state As String = Path.GetTempFileName()
+    Private ReadOnly rd As New Reader.Reader
+
+    Public Sub New()
+        Environment.SetEnvironmentVariable("MELRALIA_STATE", state)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        rd.CloseReader()
+        File.Delete(state)
+    End Sub
+
+    Private Shared Function Seconds(ByVal d As Date) As Integer
+        Return CInt((d - New Date(1970, 1, 1)).TotalSeconds)
+    End Function
+
+    ''' <summary>Logger S0012345 recording 1-minute epochs since 02:00 yesterday, then the dock opened.</summary>
+    Private Sub Logger(ParamArray more() As String)
+        Dim start = Date.Today.AddDays(-1).AddHours(2)
+        WriteState(state, {"Serial=S0012345", "Identity=S0012345", "Age=40", "Gender=M", "EpochSeconds=60", "BattLifeDays=160",
+                           "Start=" & Seconds(start), "End=" & Seconds(start.AddDays(14))}.Concat(more).ToArray())
+        rd.SetWatchType("Spectrum")
+        rd.OpenReader(0)
+    End Sub
+
+    <Fact>
+    Public Sub PortAndWatchOnReader()
+        Logger("DockConnected=0")
+        Assert.False(rd.IsPortAvailable(0))
+        Logger("LoggerPresent=0")
+        Assert.True(rd.IsPortAvailable(0))
+        Assert.False(rd.IsWatchOnReader())
+        Logger()
+        Assert.True(rd.IsWatchOnReader())
+    End Sub
+
+    <Fact>
+    Public Sub ReadInfo()
+        Logger()
+        Dim info As New WatchInfo
+        Assert.True(rd.ReadInfo(info), rd.GetErrorMsg())
+        Assert.Equal({"S0012345", "S0012345", "0012345", "Spectrum", "M"}, {info.UnitID, info.SubjectID, info.SerialNumber, info.WatchType, info.Gender})
+        Assert.Equal({40, 4, 160, CInt((Now - Date.Today.AddDays(-1).AddHours(2)).TotalMinutes)}, {info.Age, info.Epoch, info.BatteryLife, info.SampleCount})
+        Assert.Equal({Date.Today.AddDays(-1).ToString("MM/dd/yy", En), "02:00"}, {info.StartDate, info.StartTime})
+    End Sub
+
+    ''' <summary>Activity and wrist status come one per epoch, side by side; the logger was off the wrist 02:00-02:30.</summary>
+    <Fact>
+    Public Sub DownloadActivityAndWristStatus()
+        Logger()
+        Dim info As New WatchInfo, data(0) As Integer, n As Integer, wrist(0) As Single, act(0) As Single
+        Assert.True(rd.ReadDataUnCompressed(info, data, n), rd.GetErrorMsg())
+        Assert.Equal(info.SampleCount, n)
+        Assert.True(rd.ReadDataChannel(2, info, wrist, n))
+        Assert.True(rd.ReadDataChannel(1, info, act, n))
+        Assert.Equal(data.Select(Function(v) CSng(v)), act)
+        Assert.Equal({0!, 0!, 1!}, {wrist(0), wrist(29), wrist(30)})
+        Assert.Equal({0, 0, 0}, {data(0), data(29), If(data(30) > 0, 0, 1)})
+    End Sub
+
+    ''' <summary>The logger clock is set to the given start; recording begins 3 minutes later for 14 days.</summary>
+    <Fact>
+    Public Sub StartWatchAndConfigureAndStart()
+        Logger()
+        Dim info As New WatchInfo With {.SubjectID = "S0012345", .Age = 33, .Gender = "F", .Epoch = 4, .StartDate = "03/15/24", .StartTime = "09:00"}
+        Assert.True(rd.StartWatch(info), rd.GetErrorMsg())
+        Dim st = ReadState(state)
+        Assert.Equal({Seconds(#3/15/2024 9:03:00 AM#).ToString(), Seconds(#3/29/2024 9:00:00 AM#).ToString(), "60", "33"}, {st("Start"), st("End"), st("EpochSeconds"), st("Age")})
+        Assert.InRange(CInt(st("ClockOffsetSeconds")) - (Seconds(#3/15/2024 9:00:00 AM#) - Seconds(Now)), -2, 2)
+        info.SubjectID = "P-1001"
+        Assert.True(rd.ConfigureAndStartWatch(info), rd.GetErrorMsg())
+        Assert.Equal("P-1001", ReadState(state)("Identity"))
+    End Sub
+
+    ''' <summary>Status handling: an empty dock is no error; a corrupted configuration is a parse error with the status text.</summary>
+    <Fact>
+    Public Sub StatusErrors()
+        Logger("LoggerPresent=0")
+        Assert.False(rd.ReadInfo(New WatchInfo))
+        Assert.False(rd.bParseError())
+        Assert.Equal("Place Spectrum watch in reader and check alignment.", rd.GetErrorMsg())
+        Logger("CorruptConfig=1")
+        Assert.False(rd.ReadInfo(New WatchInfo))
+        Assert.True(rd.bParseError())
+        Assert.Contains("configuration failed its check", rd.GetErrorMsg())
+    End Sub
+
+    ''' <summary>A reset warning (10026) is accepted; a communication error (3001) is retried.</summary>
+    <Fact>
+    Public Sub AcceptedWarningsAndRetries()
+        Logger("Resets=2", "CommErrors=1")
+        Dim info As New WatchInfo
+        Assert.True(rd.ReadInfo(info), rd.GetErrorMsg())
+        Assert.Equal(2, info.WasReset)
+        Assert.Equal("0", ReadState(state)("CommErrors"))
+        Assert.True(rd.ChangeBattery("03/15/24"))
+    End Sub
+End Class
+
+Public Class ReaderTypeTests
+    <Fact>
+    Public Sub ChooseTypeAndClose()
+        Dim rd As New Reader.Reader
+        Assert.False(rd.SetWatchType("Pedometer"))
+        Assert.True(rd.SetWatchType("MotionLogger"))
+        Assert.Null(rd.MotionLogger)
+        Assert.True(rd.SetWatchType("ActiWatch"))
+        Assert.NotNull(rd.ActiWatch)
+        rd.CloseReader()
+        Assert.Null(rd.ActiWatch)
+        Assert.Equal("No error information available.", rd.GetErrorMsg())
+    End Sub
+End Class

@@ -231,7 +231,7 @@ Public Class Reader
                     Return MotionLogger.IsPortAvailable(nComm)
                 End If
             Case "Spectrum"
-                Spectrum.IsPortAvailable(nComm)
+                Return Spectrum.IsPortAvailable(nComm)
             Case "AX3"
                 ' The AX3 reader does not use a COM port, so nComm is ignored.
                 Return AX3.IsPortAvailable(0)
