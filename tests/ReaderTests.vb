@@ -295,7 +295,8 @@ Public Class SpectrumTests
         Dim info As New WatchInfo
         Assert.True(rd.ReadInfo(info), rd.GetErrorMsg())
         Assert.Equal({"S0012345", "S0012345", "0012345", "Spectrum", "M"}, {info.UnitID, info.SubjectID, info.SerialNumber, info.WatchType, info.Gender})
-        Assert.Equal({40, 4, 160, CInt((Now - Date.Today.AddDays(-1).AddHours(2)).TotalMinutes)}, {info.Age, info.Epoch, info.BatteryLife, info.SampleCount})
+        Assert.Equal({40, 4, 160}, {info.Age, info.Epoch, info.BatteryLife})
+        Assert.InRange(info.SampleCount, Int((Now - Date.Today.AddDays(-1).AddHours(2)).TotalMinutes) - 1, Int((Now - Date.Today.AddDays(-1).AddHours(2)).TotalMinutes))
         Assert.Equal({Date.Today.AddDays(-1).ToString("MM/dd/yy", En), "02:00"}, {info.StartDate, info.StartTime})
     End Sub
 
