@@ -92,7 +92,7 @@ Public Class ActiWatchTests
         Assert.Equal(0, n)
     End Sub
 
-    ''' <summary>A page whose checksum does not match (line noise) is read again; the samples are those of the good read.</summary>
+    ''' <summary>A page whose checksum does not match (line noise) is read again, up to 5 retries; the samples are those of the good read.</summary>
     <Fact>
     Public Sub PageChecksumMismatchIsReadAgain()
         Watch(6, "Data=00,01,20,21,22,FE", "CorruptTransfers=1")
@@ -100,6 +100,9 @@ Public Class ActiWatchTests
         Assert.True(rd.ReadDataUnCompressed(info, data, n), rd.GetErrorMsg())
         Assert.Equal({0, 1, 16, 17, 18, -16448}, data.Take(n).ToArray())
         Assert.Equal("0", ReadState(dock.State)("CorruptTransfers"))
+        Watch(6, "CorruptTransfers=9")
+        Assert.False(rd.ReadDataUnCompressed(info, data, n))
+        Assert.Contains("Fatal Checksum error.", rd.GetErrorMsg())
     End Sub
 
     <Fact>
