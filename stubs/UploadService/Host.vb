@@ -33,6 +33,8 @@ Module Program
             File.SetLastWriteTimeUtc(dll, File.GetLastWriteTimeUtc(self))
         End If
         Dim host = CType(ApplicationHost.CreateApplicationHost(GetType(Worker), "/", appDir), Worker)
+        ' Warm up: the first request loads the service class, so "listening" means ready.
+        host.Process("GET", "UploadService.asmx", "WSDL", New String() {}, New Byte() {})
         Dim listener As New HttpListener
         listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
         listener.Start()

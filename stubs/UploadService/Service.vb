@@ -307,10 +307,11 @@ Public Class UploadService
         Return True
     End Function
 
+    ' Bit 1 watch, bit 2 breathalyzer; none for a subject not yet on record (being added).
     <WebMethod> Public Function GetSTKiosk(email As String, pwd As String, nSubjectID As Integer, ByRef nSTKiosk As Integer) As Boolean
-        Dim s = If(Ok(email, pwd), Subj(nSubjectID), Nothing)
-        If s Is Nothing Then Return False
-        nSTKiosk = s!nSTKiosk
+        If Not Ok(email, pwd) Then Return False
+        Dim s = Subj(nSubjectID, False)
+        nSTKiosk = If(s Is Nothing, 0, CInt(s!nSTKiosk))
         Return True
     End Function
 
