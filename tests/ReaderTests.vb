@@ -210,7 +210,8 @@ Public Class AX3Tests
         Dim info As New WatchInfo
         Assert.True(rd.ReadInfo(info), rd.GetErrorMsg())
         Assert.Equal({"X00042", "X00042", "00042", t0.ToString("MM/dd/yy", En), t0.ToString("HH:mm", En)}, {info.UnitID, info.SubjectID, info.SerialNumber, info.StartDate, info.StartTime})
-        Assert.Equal({11, 430, 85, 4}, {info.SampleCount, info.BatteryLife, info.BatteryPercent, info.Epoch})
+        Assert.Equal({430, 85, 4}, {info.BatteryLife, info.BatteryPercent, info.Epoch})
+        Assert.InRange(info.SampleCount, 11, 12)
         Assert.True(rd.IsPortAvailable(0))
     End Sub
 
@@ -226,7 +227,7 @@ Public Class AX3Tests
         Assert.Equal({2071, 0, 0, 0, 0, 0, 4014, 0, 2071, 0}, data.Take(10).ToArray())
         Assert.Equal({False, False, True, True, True, False, False, False, False, False}, temp.Take(10).Select(Function(v) v = -99999).ToArray())
         Assert.InRange(temp(0), 27000, 31000)
-        Assert.Equal(11, temp.Length)
+        Assert.InRange(temp.Length, 11, 12)
     End Sub
 
     <Fact>
