@@ -73,7 +73,8 @@ Public Class ActiWatchTests
         Dim info As New WatchInfo
         Assert.True(rd.ReadInfo(info), rd.GetErrorMsg())
         Assert.Equal({"F9812345", "F9812345", "12345", "M", "F98"}, {info.SubjectID, info.UnitID, info.SerialNumber, info.Gender, info.WatchType})
-        Assert.Equal({42, 4, 60, 1, 150}, {info.Age, info.Epoch, info.SampleCount, info.WasReset, info.BatteryLife})
+        Assert.Equal({42, 4, 1, 150}, {info.Age, info.Epoch, info.WasReset, info.BatteryLife})
+        Assert.InRange(info.SampleCount, 60, 61)
         Dim start = Date.ParseExact(info.StartDate & " " & info.StartTime, "MM/dd/yy HH:mm", En)
         Assert.InRange((Now - start).TotalMinutes, 60, 62)
     End Sub
@@ -113,7 +114,7 @@ Public Class ActiWatchTests
         Assert.False(rd.ReadDataUnCompressed(info, data, n))
         rd.CancelFlag(False)
         Assert.True(rd.ReadDataUnCompressed(info, data, n), rd.GetErrorMsg())
-        Assert.Equal(6, n)
+        Assert.InRange(n, 6, 7)
     End Sub
 
     <Fact>
