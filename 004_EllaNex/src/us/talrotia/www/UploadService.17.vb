@@ -11,10 +11,6 @@ Imports System.Xml.Serialization
 
 Namespace us.talrotia.www
     
-    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "2.0.50727.3053"),  _
-     System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.ComponentModel.DesignerCategoryAttribute("code"),  _
-     System.Web.Services.WebServiceBindingAttribute(Name:="UploadServiceSoap", [Namespace]:="http://tempuri.org//UploadService")>  _
     Partial Public Class UploadService
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
