@@ -24,6 +24,48 @@ Partial Public Class STUploader
 #Region " Code For Uploading"
 
     ''' <summary>
+    ''' Uploads from the watch on the reader: the setup mnuFromFile_Click does, then FromWatch.
+    ''' </summary>
+    Private Sub UploadWatch()
+        ReadWatch.CancelFlag(False)
+        bUploading = True
+        btnUploadCancel.Text = "Cancel"
+        btnUploadCancel.Enabled = True
+        SetFrame("fraUploadWatch")
+        lblWatchType.Text = WatchType
+        FromWatch()
+    End Sub
+
+    ''' <summary>
+    ''' The server's date, read twice. The two readings must agree within 4 minutes; otherwise, or
+    ''' on any error, a warning is shown and the local clock is used.
+    ''' </summary>
+    Private Function GetServerDate() As Date
+        Try
+            Dim sDate As String = ""
+            Dim sDateLocal As String = ""
+            If Not Services.GetDate(KV_USER, KV_PWD, sDate) Then
+                Throw New Exception("Cannot retreive date from server")
+            End If
+            If Not Services.GetDate(KV_USER, KV_PWD, sDateLocal) Then
+                Throw New Exception("Cannot retreive comparison Date from server")
+            End If
+            Dim dataDate As Date = Date.Parse(sDate, culture, System.Globalization.DateTimeStyles.NoCurrentDateDefault).ToLocalTime
+            Dim dataDateLocal As Date = Date.Parse(sDateLocal, culture, System.Globalization.DateTimeStyles.NoCurrentDateDefault).ToLocalTime
+            Dim diffTime As System.TimeSpan = dataDateLocal.Subtract(dataDate)
+            If diffTime.TotalMinutes() > 4 Or diffTime.TotalMinutes() < -4 Then
+                Throw New Exception("Invalid date retrieved from server")
+            End If
+            Return dataDateLocal
+        Catch ex As Exception
+            MsgBox("Warning - Using local date/time. " & _
+                   "Please verify it is correct before continuing." & ex.Message, _
+                   MsgBoxStyle.OkOnly, "Error Retreiving Date")
+            Return Now
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Runs one full read-upload-restart cycle for the watch on the reader. Any cancel or failure
     ''' leaves bUploading False and returns before the watch is restarted, so its recording stays on
     ''' it.

@@ -450,6 +450,20 @@ Partial Public Class STUploader
 
     End Sub
     ''' <summary>
+    ''' Descriptions of a job classification and of an other classification, from dsClass and
+    ''' dsClass2 (read from the server here if no subject frame has read them yet).
+    ''' </summary>
+    Private Function JobClassification(ByVal nID As Integer) As String
+        If dsClass Is Nothing Then Services.GetJobClassifications(KV_USER, KV_PWD, dsClass)
+        Return GetJobClassDescription(dsClass.Tables(0), nID)
+    End Function
+
+    Private Function Classification(ByVal nID As Integer) As String
+        If dsClass2 Is Nothing Then Services.GetClassifications(KV_USER, KV_PWD, dsClass2)
+        Return GetClassDescription(dsClass2.Tables(0), nID)
+    End Function
+
+    ''' <summary>
     ''' Does nothing unless CurrentUserEmail holds report content and display or printing is
     ''' enabled. The report form is reused until it has been disposed.
     ''' </summary>

@@ -60,7 +60,7 @@ Partial Public Class STUploader
     ''' <summary>
     ''' Holds ';' as a character array, the form String.Split takes.
     ''' </summary>
-    Dim delim() As Char = ";".ToCharArray
+    Friend delim() As Char = ";".ToCharArray
     ''' <summary>
     ''' Each array is declared with upper bound 0, so it starts with one element rather than empty.
     ''' </summary>

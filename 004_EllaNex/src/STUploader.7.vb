@@ -183,9 +183,7 @@ Partial Public Class STUploader
 
         mnuScrollKey.Checked = Not mnuScrollKey.Checked
         KV_SCROLLKEY = mnuScrollKey.Checked
-        ' Windows registry value names ignore case, so "ScrollKey" here is the same value as
-        ' "Scrollkey" read at load.
-        SetRegistryValue("ScrollKey", KV_SCROLLKEY)
+        SetRegistryValue("Scrollkey", KV_SCROLLKEY)
     End Sub
 
     Private Sub mnuNoEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNoEmail.Click

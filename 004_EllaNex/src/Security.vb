@@ -34,10 +34,10 @@ Partial Public Class Security
             tbNewPwd.Text = ""
             tbConfirmPwd.Text = ""
         ElseIf pwd = confirm Then
-            ' Only the hash is kept and written to the ACCESS registry value. A value of 0 means
+            ' Only the hash is kept and written to the Access registry value. A value of 0 means
             ' no password is set.
             KV_ACCESS = Hash(pwd)
-            SetRegistryValue("ACCESS", KV_ACCESS)
+            SetRegistryValue("Access", KV_ACCESS)
             Me.Close()
         Else
             tbNewPwd.Text = ""
