@@ -31,7 +31,7 @@ Namespace AxSHDocVw
         Inherits UserControl
         Implements ISupportInitialize
 
-        Private ReadOnly page As New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill}
+        Private ReadOnly page As New TextBox With {.Multiline = True, .ReadOnly = True, .BackColor = SystemColors.Window, .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill}
         Private state As SHDocVw.tagREADYSTATE = SHDocVw.tagREADYSTATE.READYSTATE_COMPLETE
         Private printLines As String()
         Private printLine As Integer
