@@ -83,6 +83,7 @@ Public Class frmWaitWatch
         ' Run the poll function.
         If Me.ready.Invoke() = True Then
             Me.mresult = MsgBoxResult.Ok
+            Me.tmrPoll.Enabled = False
             Me.Close()
         End If
     End Sub
