@@ -522,6 +522,89 @@ Partial Public Class STUploader
         mAltSort = False
     End Sub
 
+    Private Sub btnSelectOfficer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectOfficer.Click
+        If LstSelectOfficer.SelectedItems.Count = 0 Then Exit Sub
+        nOfficerID = CInt(LstSelectOfficer.SelectedItems(0).SubItems(5).Text)
+        lblOfficerSelected.Text = LstSelectOfficer.SelectedItems(0).Text & ", " & LstSelectOfficer.SelectedItems(0).SubItems(1).Text
+        gbSelectOfficer.Visible = False
+        gbAssignOfficers.Visible = True
+        LoadOfficerAssignments()
+    End Sub
+
+    ''' <summary>
+    ''' Assigned Subjects (left) from GetSubjectsByOfficer, Available Subjects (right) the other
+    ''' subjects; each item's Tag tells whether the server holds it as assigned.
+    ''' </summary>
+    Private Sub LoadOfficerAssignments()
+        Try
+            Dim dsAssigned As DataSet = Nothing
+            dsData = Nothing
+            If Not Services.GetSubjectsByOfficer(KV_USER, KV_PWD, nOfficerID, dsAssigned) OrElse Not Services.GetSTSubjects(KV_USER, KV_PWD, CurrentUTCOffset, dsData) Then
+                MsgBox("Error retrieving Officer assignments.", MsgBoxStyle.OkOnly, "Error")
+                Exit Sub
+            End If
+            Dim assigned As New ArrayList
+            For Each dr As DataRow In dsAssigned.Tables(0).Rows
+                assigned.Add(CInt(dr("nSubjectID")))
+            Next
+            For Each lv As ListView In New ListView() {lstAssignments, lstAssignSubjects}
+                lv.Clear()
+                lv.Columns.Add("Subject ID", 95)
+                lv.Columns.Add("Last Name", 120)
+                lv.Columns.Add("First Name", 110)
+                lv.Columns.Add("nSubjectID", 0)
+            Next
+            For Each dr As DataRow In dsData.Tables(0).Rows
+                Dim lvi As New ListViewItem(New String() {CStr(dr("Subject")).Trim, ("" & dr("LastName")).Trim, ("" & dr("FirstName")).Trim, CStr(dr("nSubjectID"))})
+                lvi.Tag = assigned.Contains(CInt(dr("nSubjectID")))
+                If CBool(lvi.Tag) Then lstAssignments.Items.Add(lvi) Else lstAssignSubjects.Items.Add(lvi)
+            Next
+        Catch ex As Exception
+            MsgBox("Cannot access TalroTia site." & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "Access Failure")
+        End Try
+    End Sub
+
+    Private Sub btnOfficerDone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOfficerDone.Click
+        ClearFrames()
+    End Sub
+
+    ' "<-" moves the selected available subjects to the assigned list, "->" moves them back.
+    Private Sub btnAssignOfficerAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAssignOfficerAccept.Click, btnAssignOfficerDelete.Click
+        Dim src As ListView = If(sender Is btnAssignOfficerAccept, lstAssignSubjects, lstAssignments)
+        Dim dst As ListView = If(sender Is btnAssignOfficerAccept, lstAssignments, lstAssignSubjects)
+        For Each lvi As ListViewItem In New ArrayList(src.SelectedItems)
+            src.Items.Remove(lvi)
+            dst.Items.Add(lvi)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Sends the difference from the server's assignments, then reloads both lists.
+    ''' </summary>
+    Private Sub btnAssignOfficerUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAssignOfficerUpdate.Click
+        Try
+            For Each lvi As ListViewItem In lstAssignments.Items
+                If Not CBool(lvi.Tag) AndAlso Not Services.AddOfficerAssignment(KV_USER, KV_PWD, nOfficerID, CInt(lvi.SubItems(3).Text)) Then
+                    MsgBox("Cannot add officer assignemnt.", MsgBoxStyle.OkOnly, "Error Adding Officer Assignement")
+                End If
+            Next
+            For Each lvi As ListViewItem In lstAssignSubjects.Items
+                If CBool(lvi.Tag) AndAlso Not Services.DeleteOfficerAssignment(KV_USER, KV_PWD, nOfficerID, CInt(lvi.SubItems(3).Text)) Then
+                    MsgBox("Cannot delete officer assignment.", MsgBoxStyle.OkOnly, "Error Deleting Officer Assignment")
+                End If
+            Next
+        Catch ex As Exception
+            MsgBox("Failure connecting to monitoring.example site." & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "Connection Error")
+        End Try
+        LoadOfficerAssignments()
+    End Sub
+
+    Private Sub btnAssignOfficerCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAssignOfficerCancel.Click
+        gbAssignOfficers.Visible = False
+        gbSelectOfficer.Visible = True
+        SelectOfficers()
+    End Sub
+
 #End Region
 
 End Class
