@@ -240,4 +240,250 @@ Public Class EllaNexSubjectTests
         Assert.NotEqual(0, CInt(o!n2hr))
         Assert.Equal(4, CInt(o!nBACEmail) And 4)
     End Sub
+
+    Private Shared Function All(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(All(x)))
+    End Function
+
+    ' An answer that sets up a dialog of type T, then presses one of its buttons.
+    Private Shared Function Press(Of T As Form)(btn As Func(Of T, Button), Optional setup As Action(Of T) = Nothing) As Action(Of Form)
+        Return Sub(d)
+                   If setup IsNot Nothing Then setup(CType(d, T))
+                   btn(CType(d, T)).PerformClick()
+               End Sub
+    End Function
+
+    Private Shared Function SearchFor(text As String, Optional pp As Boolean = False) As Action(Of Form)
+        Return Press(Of Search)(Function(x) x.cmdSearch, Sub(x)
+                                                              x.tbLastName.Text = text
+                                                              x.chkPasspoint.Checked = pp
+                                                          End Sub)
+    End Function
+
+    <Fact>
+    Public Sub Subjects_AddNew_SavesTheSubjectAndShowsIt()
+        FillNew("AN1")
+        f.tbAddInputEmail.Text = "lee@example.com"
+        f.btnAddAddEmail.PerformClick()
+        f.btnAddSubject.PerformClick()
+        Assert.Equal({"Subject Informtion"}, Seen)
+        Dim r = Subject("AN1")
+        Assert.Equal({"Lee", "NgAN1", "03/04/1981", "lee@example.com", "1"}, {r!FirstName, r!LastName, r!ddob, r!STEmail, r!nClassification.ToString()})
+        Assert.False(f.fraAddSubject.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub Subjects_AddNew_WithIntakeMedicationsLifeStylesOptionsAndKiosk()
+        FillNew("AN2")
+        Answer(Sub(d)
+                   Dim iw = CType(d, IntakeWorksheet)
+                   For Each g In All(d).OfType(Of RadioButton).GroupBy(Function(rb) rb.Parent) : g.First().Checked = True : Next
+                   iw.rbMedsPainY.Checked = True
+                   iw.tbJob.Text = "Driver"
+                   iw.btnMedications.PerformClick()
+                   iw.btnDone.PerformClick()
+               End Sub,
+               Sub(d)
+                   Dim m = CType(d, Medications)
+                   m.cbAllMeds.SelectedIndex = 1
+                   m.txtContactPhone.Text = "555-0100"
+                   m.btnAdd.PerformClick()
+                   m.btnDone.PerformClick()
+               End Sub)
+        f.btnNewIntake.PerformClick()
+        Answer(Press(Of LifeStyle)(Function(l) l.btnDone, Sub(l) l.btnAddWHB.PerformClick()),
+               Sub(d)
+                   Dim w = CType(d, LifeStyleWHB)
+                   w.chkMon.Checked = True
+                   w.chkWT.Checked = True
+                   w.btnAccept.PerformClick()
+               End Sub)
+        f.btnAddLifeStyle.PerformClick()
+        Answer(Press(Of STKiosk)(Function(k) k.btnDone, Sub(k) k.chkBA.Checked = True))
+        f.btnAddKiosk.PerformClick()
+        Answer(Press(Of MBOptions)(Function(m) m.btnDone, Sub(m)
+                                                              m.chk2hrNotSet.Checked = False
+                                                              m.chk2HrBAC.Checked = True
+                                                          End Sub))
+        f.btnNewMBOptions.PerformClick()
+        f.btnAddSubject.PerformClick()
+        Dim r = Subject("AN2"), id = CInt(r!nSubjectID)
+        Assert.Equal({"IntakeWorksheet", "Medications", "Schedule", "Wake, Home and Bed Time Tests", "TalroTia Kiosk", "MobileBreath Options", "Subject Informtion"}, Seen)
+        Assert.Equal("Driver", svc.Table("Intake").Single(Function(x) CInt(x!nSubjectID) = id)!job)
+        Assert.Equal("555-0100", svc.Table("SubjMed").Single(Function(x) CInt(x!nsubjectid) = id)!txtContactPhone)
+        Assert.Equal(1, CInt(svc.Table("LifeStyle").Single(Function(x) CInt(x!nSubjectID) = id)!nDay))
+        Assert.Equal(2, CInt(r!nSTKiosk))
+        Assert.NotEqual(0, CInt(svc.Table("Options").Single(Function(x) CInt(x!nTypeID) = 2 AndAlso CInt(x!nID) = id)!n2hr))
+        Assert.False(bSTKiosk)
+    End Sub
+
+    <Fact>
+    Public Sub Subjects_AddNew_RefusesASubjectIDThatExists()
+        NewSubject("AN3", "Old")
+        FillNew("AN3")
+        f.btnAddSubject.PerformClick()
+        Assert.Equal({"Subject ID Exists"}, Seen)
+        Assert.True(f.fraAddSubject.Visible)
+        Assert.Equal("Old", Subject("AN3")!LastName)
+    End Sub
+
+    <Fact>
+    Public Sub Subjects_SubjectID_TakesOnlyLettersAndDigits()
+        f.mnuAddNewSubject.PerformClick()
+        f.tbAddSubject.Text = "AB-1"
+        Assert.Equal({"Invalid SubjectID"}, Seen)
+        Assert.Equal("", f.tbAddSubject.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Subjects_AddExistingPassPointSubject()
+        f.mnuAddPPSubject.PerformClick()
+        Do While f.lblAddPPSubject.Text <> "PP1002" : f.btnPPNext.PerformClick() : Loop
+        f.tbAddPPInputEmail.Text = "carl@example.com"
+        f.btnAddPPAddEmail.PerformClick()
+        f.btnAddPPSubject.PerformClick()
+        Assert.Equal({"Subject Informtion"}, Seen)
+        Assert.Equal({"True", "carl@example.com"}, {Subject("PP1002")!bST.ToString(), Subject("PP1002")!STEmail})
+    End Sub
+
+    <Fact>
+    Public Sub Subjects_SearchByID_PassPoint_ShowsTheSubjectsPassPointEmail()
+        Answer(SearchFor("PP1001", True))
+        f.mnuSearchSubjectID.PerformClick()
+        Assert.True(f.fraAddPPSubject.Visible)
+        Assert.Equal("PP1001", f.lblAddPPSubject.Text)
+        Assert.Equal({"ann.baker@example.com"}, f.lbAddPPEmail.Items.Cast(Of String))
+    End Sub
+
+    <Fact>
+    Public Sub Subjects_SearchByLastName_ThenModify()
+        NewSubject("SM1", "Quill", 2)
+        Answer(SearchFor("Quill"))
+        f.mnuSearchSubject.PerformClick()
+        Assert.Equal({"SM1", "Parole"}, {f.tbModSubject.Text, f.cbModClass2.Text})
+        f.tbModFirstName.Text = "Max"
+        f.btnModSubject.PerformClick()
+        Dim r = Subject("SM1")
+        Assert.Equal({"Max", "pat@example.com", "2"}, {r!FirstName, r!STEmail, r!nClassification.ToString()})
+    End Sub
+
+    <Fact>
+    Public Sub Subjects_Modify_WithKiosk()
+        NewSubject("MK1", "Zed")
+        f.mnuModifySubject.PerformClick()
+        f.btnModEnd.PerformClick()
+        Assert.Equal("MK1", f.tbModSubject.Text)
+        Answer(Press(Of STKiosk)(Function(k) k.btnDone, Sub(k) k.chkWatch.Checked = True))
+        f.btnModKiosk.PerformClick()
+        f.btnModSubject.PerformClick()
+        Assert.Equal(1, CInt(Subject("MK1")!nSTKiosk))
+        Assert.False(bSTKiosk)
+    End Sub
+
+    <Fact>
+    Public Sub Subjects_SearchByID_ThenDelete()
+        NewSubject("DL1", "Yar")
+        Answer(SearchFor("DL1"), Yes)
+        f.mnuSearchSubjectID.PerformClick()
+        Assert.Equal("DL1", f.tbModSubject.Text)
+        f.btnModDelete.PerformClick()
+        Assert.Equal({"Search For Subject", "Delete Subject", "No Talrotia Subjects"}, Seen)
+        Assert.False(CBool(Subject("DL1")!bST))
+    End Sub
+
+    Private Sub FillOfficer(last As String, poid As String)
+        f.tbAddLastNameOfficer.Text = last
+        f.tbAddFirstNameOfficer.Text = "Kim"
+        f.tbAddPOID.Text = poid
+        f.tbAddEmpID.Text = "E" & poid
+        f.tbAddEmailOfficer.Text = poid & "@example.com"
+    End Sub
+
+    Private Function Officer(poid As String) As DataRow
+        Return svc.Table("Officer").FirstOrDefault(Function(r) CStr(r!POID) = poid)
+    End Function
+
+    Private Sub PickOfficer(lv As ListView, poid As String)
+        lv.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(2).Text = poid).Selected = True
+    End Sub
+
+    <Fact>
+    Public Sub Officers_Add_ThenAnExistingPOIDIsRefused()
+        f.mnuAddOfficer.PerformClick()
+        FillOfficer("Ross", "P1")
+        f.btnUpdateOfficer.PerformClick()
+        Assert.Equal("Ross", Officer("P1")!Lastname)
+        PickOfficer(f.lstAddOfficer, "P1")
+        f.btnNewOfficer.PerformClick()
+        FillOfficer("Other", "P1")
+        f.btnUpdateOfficer.PerformClick()
+        Assert.Equal({"Officer Exists"}, Seen)
+        Assert.Single(svc.Table("Officer").Where(Function(r) CStr(r!POID) = "P1"))
+    End Sub
+
+    <Fact>
+    Public Sub Officers_Modify()
+        Services.AddOfficer(KV_USER, KV_PWD, "Tate", "Al", "P2", "E2", "p2@example.com")
+        f.mnuAddOfficer.PerformClick()
+        PickOfficer(f.lstAddOfficer, "P2")
+        f.tbAddEmailOfficer.Text = "tate@example.com"
+        f.btnUpdateOfficer.PerformClick()
+        Assert.Equal("tate@example.com", Officer("P2")!Email)
+    End Sub
+
+    <Fact>
+    Public Sub Officers_Delete_RefusedWhileSubjectsAreAssigned()
+        Dim busy = Services.AddOfficer(KV_USER, KV_PWD, "Busy", "Bo", "P3", "E3", "p3@example.com")
+        Services.AddOfficer(KV_USER, KV_PWD, "Free", "Fi", "P4", "E4", "p4@example.com")
+        Services.AddOfficerAssignment(KV_USER, KV_PWD, busy, NewSubject("OD1", "Uhl"))
+        f.mnuAddOfficer.PerformClick()
+        PickOfficer(f.lstAddOfficer, "P3")
+        f.btnDeleteOfficer.PerformClick()
+        Answer(Yes)
+        PickOfficer(f.lstAddOfficer, "P4")
+        f.btnDeleteOfficer.PerformClick()
+        Assert.Equal({"Assignments Exist", "Delete Officer"}, Seen)
+        Assert.NotNull(Officer("P3"))
+        Assert.Null(Officer("P4"))
+    End Sub
+
+    <Fact>
+    Public Sub Officers_SubjectAssignments_UpdateSendsTheDifference()
+        Dim o = Services.AddOfficer(KV_USER, KV_PWD, "Vale", "Vi", "P5", "E5", "p5@example.com")
+        Dim a = NewSubject("OA1", "Aly"), b = NewSubject("OA2", "Bly")
+        Services.AddOfficerAssignment(KV_USER, KV_PWD, o, a)
+        f.mnuAssignments.PerformClick()
+        PickOfficer(f.LstSelectOfficer, "P5")
+        f.btnSelectOfficer.PerformClick()
+        Assert.Equal("Vale, Vi", f.lblOfficerSelected.Text)
+        Dim ids = Function(lv As ListView) lv.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
+        Assert.Equal({"OA1"}, ids(f.lstAssignments))
+        Assert.Contains("OA2", ids(f.lstAssignSubjects))
+        f.lstAssignSubjects.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "OA2").Selected = True
+        f.btnAssignOfficerAccept.PerformClick()
+        Assert.Equal({"OA1", "OA2"}, ids(f.lstAssignments))
+        f.lstAssignments.SelectedItems.Clear()
+        f.lstAssignments.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "OA1").Selected = True
+        f.btnAssignOfficerDelete.PerformClick()
+        f.btnAssignOfficerUpdate.PerformClick()
+        Assert.Empty(Seen)
+        Assert.Equal({"OA2"}, ids(f.lstAssignments))
+        Assert.Equal({b}, svc.Table("OfficerSubject").Where(Function(r) CInt(r!nOfficerID) = o).Select(Function(r) CInt(r!nSubjectID)))
+        Assert.Equal({"OA2"}, ids(f.lstAssignments))
+        f.btnAssignOfficerCancel.PerformClick()
+        Assert.True(f.gbSelectOfficer.Visible)
+        f.btnOfficerDone.PerformClick()
+        Assert.False(f.fraAssignOfficers.Visible)
+        Assert.Empty(Seen)
+    End Sub
+
+    <Fact>
+    Public Sub Officers_ARefusedLoginIsShownAndTheWindowStays()
+        KV_PWD = "wrong"
+        f.mnuAddOfficer.PerformClick()
+        Application.DoEvents()
+        Assert.Equal({"Error"}, Seen)
+        Assert.False(f.IsDisposed)
+        Assert.True(f.Visible)
+    End Sub
 End Class

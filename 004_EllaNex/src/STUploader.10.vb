@@ -72,13 +72,12 @@ Partial Public Class STUploader
                 CurrentClassificationText = ""
             End If
 
-            ' Each address is trimmed and followed by ";". For example, {"a@x", " b@y "} builds
-            ' "a@x;b@y;".
+            ' Each address is trimmed and joined with ";". For example, {"a@x", " b@y "} gives "a@x;b@y".
             email = ""
             For Each temp In CurrentEmail
                 email = email & temp.Trim & ";"
             Next
-            email.TrimEnd(delim)
+            email = email.TrimEnd(delim)
             ' With no addresses and the no-email menu unchecked, the default e-mail option is
             ' forced on before it is read.
             If email.Length = 0 And Not mnuNoEmail.Checked Then
@@ -145,10 +144,10 @@ Partial Public Class STUploader
                     End If
                 Catch ex As Exception
                     MsgBox("Failure connecting to service.example site." & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "Connection Error")
-                    bIntakeOK = False
+                    bSTKiosk = False
                     Exit Sub
                 End Try
-                bIntakeOK = False
+                bSTKiosk = False
             End If
             ' Deletions run before additions. Only entries with a server ID above 0 are deleted,
             ' and only undeleted entries with ID 0 are added. An entry that is both deleted and ID
@@ -469,6 +468,7 @@ Partial Public Class STUploader
         frmSearch.SearchPP = True
 
         If frmSearch.ShowDialog = Windows.Forms.DialogResult.OK Then
+            SearchPP = frmSearch.PP
             If frmSearch.PP Then
                 flagModType = 1
                 Search = frmSearch.SearchLastName

@@ -65,13 +65,12 @@ Partial Public Class STUploader
             Dim iCount As Integer
             Dim strTemp As String
             Dim strEmail As String = ""
-            ' Each address is trimmed and followed by ";". For example, {"a@x", " b@y "} becomes
-            ' "a@x;b@y;".
+            ' Each address is trimmed and joined with ";". For example, {"a@x", " b@y "} gives "a@x;b@y".
             For Each vEmail As Object In CurrentEmail
                 strTemp = CStr(vEmail)
                 strEmail += strTemp.Trim & ";"
             Next
-            strEmail.TrimEnd(delim)
+            strEmail = strEmail.TrimEnd(delim)
             ' With no addresses and the no-email menu unchecked, default email is forced on so the
             ' subject still gets notifications.
             If strEmail.Length = 0 And Not mnuNoEmail.Checked Then chkModDefaultEmail.Checked = True
@@ -130,10 +129,10 @@ Partial Public Class STUploader
                     End If
                 Catch ex As Exception
                     MsgBox("Failure connecting to monitoring.example site." & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "Connection Error")
-                    bIntakeOK = False
+                    bSTKiosk = False
                     Return
                 End Try
-                bIntakeOK = False
+                bSTKiosk = False
             End If
 
             ' Deletions run before additions. A row marked deleted that has no server ID (0) was
@@ -457,8 +456,8 @@ Partial Public Class STUploader
             dsData = Nothing
             If Not Services.GetAllOfficers(KV_USER, KV_PWD, dsData) Then
                 MsgBox("Error retrieving Officer information.", MsgBoxStyle.OkOnly, "Error")
-                ' When the officer list cannot be read, this form is closed.
-                Me.Close()
+                ' When the officer list cannot be read, the officer frame is closed.
+                ClearFrames()
             End If
             Dim lstItem As ListViewItem
             Dim ch As ColumnHeader

@@ -502,7 +502,7 @@ Partial Public Class STUploader
                     cbModClass.SelectedIndex = cbModClass.FindStringExact(GetJobClassDescription(dsClass.Tables(0), CInt(subjects.Tables(0).Rows(cmModBindingManager.Position)("nJobClassification"))))
                 End If
 
-                If cbAddPPClass2.Enabled Then
+                If cbModClass2.Enabled Then
                     If IsDBNull(subjects.Tables(0).Rows(cmModBindingManager.Position)("nClassification")) Then
                         cbModClass2.SelectedIndex = 0
                     Else

@@ -67,11 +67,11 @@ Partial Public Class STUploader
             End If
             ' collect all the emails
             strEmail = ""
-            ' The addresses are joined with ";" after each one, so two addresses give "a;b;".
+            ' The addresses are joined with ";" between them, so two addresses give "a;b".
             For Each strTemp In CurrentEmail
                 strEmail += strTemp.Trim + ";"
             Next strTemp
-            strEmail.TrimEnd(delim)
+            strEmail = strEmail.TrimEnd(delim)
             ' With no addresses and no-email mode off, the default e-mail is switched on so the
             ' subject still has a destination.
             If strEmail.Length = 0 And Not mnuNoEmail.Checked Then chkAddPPDefaultEmail.Checked = True
