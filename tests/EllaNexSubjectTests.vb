@@ -265,8 +265,11 @@ Public Class EllaNexSubjectTests
         FillNew("AN1")
         f.tbAddInputEmail.Text = "lee@example.com"
         f.btnAddAddEmail.PerformClick()
+        Dim shown As String = Nothing
+        Answer(Press(Of ShowSubject)(Function(x) x.btnOK, Sub(x) shown = String.Join(" ", x.lblSubject.Text, x.lblLastName.Text, x.lblClass2.Text, x.lblDOB.Text)))
         f.btnAddSubject.PerformClick()
         Assert.Equal({"Subject Informtion"}, Seen)
+        Assert.Equal("AN1 NgAN1 Probation 03/04/1981", shown)
         Dim r = Subject("AN1")
         Assert.Equal({"Lee", "NgAN1", "03/04/1981", "lee@example.com", "1"}, {r!FirstName, r!LastName, r!ddob, r!STEmail, r!nClassification.ToString()})
         Assert.False(f.fraAddSubject.Visible)
