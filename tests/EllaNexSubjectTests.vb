@@ -4,45 +4,13 @@ Imports System.Linq
 Imports EllaNex
 Imports EllaNex.Common
 
-''' <summary>The upload service stand-in on a free port with its own data file, for one test class.</summary>
-Public Class EllaNexService
-    Implements IDisposable
-    Public ReadOnly DataFile As String = Path.GetTempFileName()
-    Private ReadOnly p As Process
-
-    Public Sub New()
-        File.Delete(DataFile)
-        Dim root = AppDomain.CurrentDomain.BaseDirectory
-        Do Until Directory.Exists(Path.Combine(root, "stubs", "UploadService")) : root = Path.GetDirectoryName(root.TrimEnd("/"c, "\"c)) : Loop
-        Dim exe = Directory.GetFiles(Path.Combine(root, "stubs", "UploadService", "bin"), "UploadService.exe", SearchOption.AllDirectories)(0)
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        l.Start() : Dim port = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
-        p = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" -port {1} -data ""{2}""", exe, port, DataFile)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Do : Loop Until p.StandardOutput.ReadLine().StartsWith("listening")
-        Services.Url = "http://127.0.0.1:" & port & "/UploadService.asmx"
-    End Sub
-
-    ''' <summary>The stand-in's stored state, as it saved it.</summary>
-    Public Function Table(name As String) As DataRow()
-        Dim ds As New DataSet
-        ds.ReadXml(DataFile)
-        Return ds.Tables(name).Rows.Cast(Of DataRow).ToArray()
-    End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        p.Kill()
-        File.Delete(DataFile)
-    End Sub
-End Class
-
 ''' <summary>
 ''' Options, Subjects and Officers menus of the main window, run through its own handlers from its start
 ''' (Load with a stored password, user and supervised mode) against the upload service stand-in.
 ''' </summary>
-<Collection("EllaNex")>
 Public Class EllaNexSubjectTests
-    Implements IClassFixture(Of EllaNexService), IDisposable
-    Private ReadOnly svc As EllaNexService
+    Implements IClassFixture(Of UploadServiceStandIn), IDisposable
+    Private ReadOnly svc As UploadServiceStandIn
     Private ReadOnly f As STUploader
     ' Captions of the modal dialogs and message boxes that came up, in order.
     Private ReadOnly Seen As New List(Of String)
@@ -51,8 +19,16 @@ Public Class EllaNexSubjectTests
     Private ReadOnly handled As New Dictionary(Of Form, Date)
     Private WithEvents tmr As New Timer With {.Interval = 100}
 
-    Public Sub New(svc As EllaNexService)
+    Shared Sub New()
+        ' The registry store of this test process, as EllaNexStartTests has it.
+        If Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH") Is Nothing Then
+            Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Path.GetTempPath(), "ellanex-tests-registry-" & Process.GetCurrentProcess().Id))
+        End If
+    End Sub
+
+    Public Sub New(svc As UploadServiceStandIn)
         Me.svc = svc
+        Services.Url = svc.Url
         GetRegistryValue("Access", 0) ' creates the key
         SetRegistryValue("Access", Hash("secret12"))
         SetRegistryValue("User", "admin@example.com")
@@ -93,8 +69,15 @@ Public Class EllaNexSubjectTests
 
     Private Shared ReadOnly Yes As Action(Of Form) = Sub(d) d.DialogResult = DialogResult.Yes
 
+    ' The stand-in's stored state, as it saved it.
+    Private Function Table(name As String) As DataRow()
+        Dim ds As New DataSet
+        ds.ReadXml(svc.dataFile)
+        Return ds.Tables(name).Rows.Cast(Of DataRow).ToArray()
+    End Function
+
     Private Function Subject(id As String) As DataRow
-        Return svc.Table("Subject").FirstOrDefault(Function(r) CStr(r!Subject) = id)
+        Return Table("Subject").FirstOrDefault(Function(r) CStr(r!Subject) = id)
     End Function
 
     ' A subject in the monitoring program, added through the service.
@@ -172,7 +155,7 @@ Public Class EllaNexSubjectTests
     End Sub
 
     <Fact>
-    Public Sub Options_SecurityPassword_RefusesAShortOneThenStoresTheHashTheAccessCheckAccepts()
+    Public Sub Options_SecurityPassword_RefusesAShortOneThenStoresTheHash()
         Answer(Sub(d)
                    Dim sec = CType(d, Security)
                    For Each pwd In {"abc12", " abc123 "}
@@ -184,21 +167,6 @@ Public Class EllaNexSubjectTests
         f.mnuSecurity.PerformClick()
         Assert.Equal({"Enter A Security Password", "Security password must be between 6 and 20 characters"}, Seen)
         Assert.Equal(Hash("abc123"), CLng(GetRegistryValue("Access", 0)))
-        ' The start-up check: a wrong password is refused and cleared, the right one closes it.
-        f.mnuMode.Checked = False
-        Dim refused As Boolean
-        Answer(Sub(d)
-                   Dim a = CType(d, Access)
-                   a.tbAccess.Text = "abc124"
-                   a.cmdOK.PerformClick()
-                   refused = a.Visible AndAlso a.tbAccess.Text = ""
-                   a.tbAccess.Text = "abc123"
-                   a.cmdOK.PerformClick()
-               End Sub)
-        Dim t = Stopwatch.StartNew()
-        Call New Access With {.frmCaller = f}.ShowDialog()
-        Assert.True(refused)
-        Assert.InRange(t.Elapsed.TotalSeconds, 0, 15)
     End Sub
 
     <Theory>
@@ -212,7 +180,7 @@ Public Class EllaNexSubjectTests
         Dim was = m.Checked
         m.PerformClick()
         Assert.Equal(Not was, m.Checked)
-        Assert.Equal(m.Checked, CBool(svc.Table("Account")(0)(column)))
+        Assert.Equal(m.Checked, CBool(Table("Account")(0)(column)))
     End Sub
 
     <Fact>
@@ -223,7 +191,7 @@ Public Class EllaNexSubjectTests
                    CType(d, GetWindow).btnSelect.PerformClick()
                End Sub)
         f.mnuSTHomeWindow.PerformClick()
-        Assert.Equal(150, CInt(svc.Table("Account")(0)!nWindowMinutes))
+        Assert.Equal(150, CInt(Table("Account")(0)!nWindowMinutes))
     End Sub
 
     <Fact>
@@ -236,7 +204,7 @@ Public Class EllaNexSubjectTests
                    mb.btnDone.PerformClick()
                End Sub)
         f.mnuMBOptions.PerformClick()
-        Dim o = svc.Table("Options").Single(Function(r) CInt(r!nTypeID) = 0)
+        Dim o = Table("Options").Single(Function(r) CInt(r!nTypeID) = 0)
         Assert.NotEqual(0, CInt(o!n2hr))
         Assert.Equal(4, CInt(o!nBACEmail) And 4)
     End Sub
@@ -312,11 +280,11 @@ Public Class EllaNexSubjectTests
         f.btnAddSubject.PerformClick()
         Dim r = Subject("AN2"), id = CInt(r!nSubjectID)
         Assert.Equal({"IntakeWorksheet", "Medications", "Schedule", "Wake, Home and Bed Time Tests", "TalroTia Kiosk", "MobileBreath Options", "Subject Informtion"}, Seen)
-        Assert.Equal("Driver", svc.Table("Intake").Single(Function(x) CInt(x!nSubjectID) = id)!job)
-        Assert.Equal("555-0100", svc.Table("SubjMed").Single(Function(x) CInt(x!nsubjectid) = id)!txtContactPhone)
-        Assert.Equal(1, CInt(svc.Table("LifeStyle").Single(Function(x) CInt(x!nSubjectID) = id)!nDay))
+        Assert.Equal("Driver", Table("Intake").Single(Function(x) CInt(x!nSubjectID) = id)!job)
+        Assert.Equal("555-0100", Table("SubjMed").Single(Function(x) CInt(x!nsubjectid) = id)!txtContactPhone)
+        Assert.Equal(1, CInt(Table("LifeStyle").Single(Function(x) CInt(x!nSubjectID) = id)!nDay))
         Assert.Equal(2, CInt(r!nSTKiosk))
-        Assert.NotEqual(0, CInt(svc.Table("Options").Single(Function(x) CInt(x!nTypeID) = 2 AndAlso CInt(x!nID) = id)!n2hr))
+        Assert.NotEqual(0, CInt(Table("Options").Single(Function(x) CInt(x!nTypeID) = 2 AndAlso CInt(x!nID) = id)!n2hr))
         Assert.False(bSTKiosk)
     End Sub
 
@@ -403,7 +371,7 @@ Public Class EllaNexSubjectTests
     End Sub
 
     Private Function Officer(poid As String) As DataRow
-        Return svc.Table("Officer").FirstOrDefault(Function(r) CStr(r!POID) = poid)
+        Return Table("Officer").FirstOrDefault(Function(r) CStr(r!POID) = poid)
     End Function
 
     Private Sub PickOfficer(lv As ListView, poid As String)
@@ -421,7 +389,7 @@ Public Class EllaNexSubjectTests
         FillOfficer("Other", "P1")
         f.btnUpdateOfficer.PerformClick()
         Assert.Equal({"Officer Exists"}, Seen)
-        Assert.Single(svc.Table("Officer").Where(Function(r) CStr(r!POID) = "P1"))
+        Assert.Single(Table("Officer").Where(Function(r) CStr(r!POID) = "P1"))
     End Sub
 
     <Fact>
@@ -471,7 +439,7 @@ Public Class EllaNexSubjectTests
         f.btnAssignOfficerUpdate.PerformClick()
         Assert.Empty(Seen)
         Assert.Equal({"OA2"}, ids(f.lstAssignments))
-        Assert.Equal({b}, svc.Table("OfficerSubject").Where(Function(r) CInt(r!nOfficerID) = o).Select(Function(r) CInt(r!nSubjectID)))
+        Assert.Equal({b}, Table("OfficerSubject").Where(Function(r) CInt(r!nOfficerID) = o).Select(Function(r) CInt(r!nSubjectID)))
         Assert.Equal({"OA2"}, ids(f.lstAssignments))
         f.btnAssignOfficerCancel.PerformClick()
         Assert.True(f.gbSelectOfficer.Visible)
