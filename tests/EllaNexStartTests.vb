@@ -12,7 +12,7 @@ Public Class UploadServiceStandIn
 
     Public ReadOnly Url As String
     Private ReadOnly proc As Process
-    Private ReadOnly dataFile As String = Path.Combine(Path.GetTempPath(), "ellanex-tests-" & Guid.NewGuid().ToString("N") & ".xml")
+    Public ReadOnly dataFile As String = Path.Combine(Path.GetTempPath(), "ellanex-tests-" & Guid.NewGuid().ToString("N") & ".xml")
 
     Public Sub New()
         Dim l As New TcpListener(IPAddress.Loopback, 0)

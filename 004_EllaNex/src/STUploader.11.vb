@@ -65,13 +65,12 @@ Partial Public Class STUploader
             Dim iCount As Integer
             Dim strTemp As String
             Dim strEmail As String = ""
-            ' Each address is trimmed and followed by ";". For example, {"a@x", " b@y "} becomes
-            ' "a@x;b@y;".
+            ' Each address is trimmed and joined with ";". For example, {"a@x", " b@y "} gives "a@x;b@y".
             For Each vEmail As Object In CurrentEmail
                 strTemp = CStr(vEmail)
                 strEmail += strTemp.Trim & ";"
             Next
-            strEmail.TrimEnd(delim)
+            strEmail = strEmail.TrimEnd(delim)
             ' With no addresses and the no-email menu unchecked, default email is forced on so the
             ' subject still gets notifications.
             If strEmail.Length = 0 And Not mnuNoEmail.Checked Then chkModDefaultEmail.Checked = True
@@ -130,10 +129,10 @@ Partial Public Class STUploader
                     End If
                 Catch ex As Exception
                     MsgBox("Failure connecting to monitoring.example site." & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "Connection Error")
-                    bIntakeOK = False
+                    bSTKiosk = False
                     Return
                 End Try
-                bIntakeOK = False
+                bSTKiosk = False
             End If
 
             ' Deletions run before additions. A row marked deleted that has no server ID (0) was
@@ -457,8 +456,8 @@ Partial Public Class STUploader
             dsData = Nothing
             If Not Services.GetAllOfficers(KV_USER, KV_PWD, dsData) Then
                 MsgBox("Error retrieving Officer information.", MsgBoxStyle.OkOnly, "Error")
-                ' When the officer list cannot be read, this form is closed.
-                Me.Close()
+                ' When the officer list cannot be read, the officer frame is closed.
+                ClearFrames()
             End If
             Dim lstItem As ListViewItem
             Dim ch As ColumnHeader
@@ -520,6 +519,89 @@ Partial Public Class STUploader
         SelectOfficers()
         mIntSelectedCol = -1
         mAltSort = False
+    End Sub
+
+    Private Sub btnSelectOfficer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectOfficer.Click
+        If LstSelectOfficer.SelectedItems.Count = 0 Then Exit Sub
+        nOfficerID = CInt(LstSelectOfficer.SelectedItems(0).SubItems(5).Text)
+        lblOfficerSelected.Text = LstSelectOfficer.SelectedItems(0).Text & ", " & LstSelectOfficer.SelectedItems(0).SubItems(1).Text
+        gbSelectOfficer.Visible = False
+        gbAssignOfficers.Visible = True
+        LoadOfficerAssignments()
+    End Sub
+
+    ''' <summary>
+    ''' Assigned Subjects (left) from GetSubjectsByOfficer, Available Subjects (right) the other
+    ''' subjects; each item's Tag tells whether the server holds it as assigned.
+    ''' </summary>
+    Private Sub LoadOfficerAssignments()
+        Try
+            Dim dsAssigned As DataSet = Nothing
+            dsData = Nothing
+            If Not Services.GetSubjectsByOfficer(KV_USER, KV_PWD, nOfficerID, dsAssigned) OrElse Not Services.GetSTSubjects(KV_USER, KV_PWD, CurrentUTCOffset, dsData) Then
+                MsgBox("Error retrieving Officer assignments.", MsgBoxStyle.OkOnly, "Error")
+                Exit Sub
+            End If
+            Dim assigned As New ArrayList
+            For Each dr As DataRow In dsAssigned.Tables(0).Rows
+                assigned.Add(CInt(dr("nSubjectID")))
+            Next
+            For Each lv As ListView In New ListView() {lstAssignments, lstAssignSubjects}
+                lv.Clear()
+                lv.Columns.Add("Subject ID", 95)
+                lv.Columns.Add("Last Name", 120)
+                lv.Columns.Add("First Name", 110)
+                lv.Columns.Add("nSubjectID", 0)
+            Next
+            For Each dr As DataRow In dsData.Tables(0).Rows
+                Dim lvi As New ListViewItem(New String() {CStr(dr("Subject")).Trim, ("" & dr("LastName")).Trim, ("" & dr("FirstName")).Trim, CStr(dr("nSubjectID"))})
+                lvi.Tag = assigned.Contains(CInt(dr("nSubjectID")))
+                If CBool(lvi.Tag) Then lstAssignments.Items.Add(lvi) Else lstAssignSubjects.Items.Add(lvi)
+            Next
+        Catch ex As Exception
+            MsgBox("Cannot access TalroTia site." & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "Access Failure")
+        End Try
+    End Sub
+
+    Private Sub btnOfficerDone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOfficerDone.Click
+        ClearFrames()
+    End Sub
+
+    ' "<-" moves the selected available subjects to the assigned list, "->" moves them back.
+    Private Sub btnAssignOfficerAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAssignOfficerAccept.Click, btnAssignOfficerDelete.Click
+        Dim src As ListView = If(sender Is btnAssignOfficerAccept, lstAssignSubjects, lstAssignments)
+        Dim dst As ListView = If(sender Is btnAssignOfficerAccept, lstAssignments, lstAssignSubjects)
+        For Each lvi As ListViewItem In New ArrayList(src.SelectedItems)
+            src.Items.Remove(lvi)
+            dst.Items.Add(lvi)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Sends the difference from the server's assignments, then reloads both lists.
+    ''' </summary>
+    Private Sub btnAssignOfficerUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAssignOfficerUpdate.Click
+        Try
+            For Each lvi As ListViewItem In lstAssignments.Items
+                If Not CBool(lvi.Tag) AndAlso Not Services.AddOfficerAssignment(KV_USER, KV_PWD, nOfficerID, CInt(lvi.SubItems(3).Text)) Then
+                    MsgBox("Cannot add officer assignemnt.", MsgBoxStyle.OkOnly, "Error Adding Officer Assignement")
+                End If
+            Next
+            For Each lvi As ListViewItem In lstAssignSubjects.Items
+                If CBool(lvi.Tag) AndAlso Not Services.DeleteOfficerAssignment(KV_USER, KV_PWD, nOfficerID, CInt(lvi.SubItems(3).Text)) Then
+                    MsgBox("Cannot delete officer assignment.", MsgBoxStyle.OkOnly, "Error Deleting Officer Assignment")
+                End If
+            Next
+        Catch ex As Exception
+            MsgBox("Failure connecting to monitoring.example site." & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "Connection Error")
+        End Try
+        LoadOfficerAssignments()
+    End Sub
+
+    Private Sub btnAssignOfficerCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAssignOfficerCancel.Click
+        gbAssignOfficers.Visible = False
+        gbSelectOfficer.Visible = True
+        SelectOfficers()
     End Sub
 
 #End Region
