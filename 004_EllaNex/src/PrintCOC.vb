@@ -63,15 +63,15 @@ Public Class PrintCOC
             Else
                 ' Called before Common.CurrentUTCOffset is read by both subject calls below.
                 Common.UTCUpdate()
-                ' Empty text fetches the full subject list. Otherwise opt is 1 for a last-name
-                ' search and 0 for a subject ID search.
+                ' Empty text fetches the full subject list. Otherwise opt is 1 for a subject ID
+                ' search and 0 for a last-name search.
                 If searchLN.Length = 0 Then
                     Application.DoEvents()
                     Common.Services.GetSTSubjects(Common.KV_USER, Common.KV_PWD, Common.CurrentUTCOffset, dsdata)
                 Else
                     Application.DoEvents()
                     Dim opt As Integer = 0
-                    If rbLastname.Checked Then
+                    If rbSubject.Checked Then
                         opt = 1
                     End If
                     Common.Services.SearchSTSubjects(Common.KV_USER, Common.KV_PWD, Common.CurrentUTCOffset, searchLN, dsdata, opt)
