@@ -15,7 +15,7 @@ Public Class EllaNexReportTests
     Private ReadOnly Shown As New List(Of String)
     ' What to do with the next dialogs; one with nothing queued gets OK.
     Private ReadOnly Answers As New Queue(Of Action(Of Form))
-    Private ReadOnly handled As New HashSet(Of Form)
+    Private ReadOnly handled As New Dictionary(Of Form, Date)
     Private WithEvents tmr As New Timer With {.Interval = 100, .Enabled = True}
     Private Shared count As Integer
 
@@ -31,7 +31,13 @@ Public Class EllaNexReportTests
     End Sub
 
     Private Sub tmr_Tick(sender As Object, e As EventArgs) Handles tmr.Tick
-        For Each d In Application.OpenForms.Cast(Of Form).Where(Function(o) o.Modal AndAlso o.Visible AndAlso handled.Add(o)).ToList()
+        For Each d In Application.OpenForms.Cast(Of Form).Where(Function(o) o.Modal AndAlso o.Visible).ToList()
+            ' One still open 15 s after its answer (a broken job) is closed, so the test ends.
+            If handled.ContainsKey(d) Then
+                If (Now - handled(d)).TotalSeconds > 15 Then d.Close()
+                Continue For
+            End If
+            handled(d) = Now
             Shown.Add(d.Text & ": " & String.Join("|", d.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).
                 Where(Function(fi) fi.FieldType Is GetType(String)).Select(Function(fi) CStr(fi.GetValue(d))).Where(Function(s) s <> "" AndAlso s <> d.Text)))
             Dim a = If(Answers.Count > 0, Answers.Dequeue(), Sub(x As Form) x.DialogResult = DialogResult.OK)
