@@ -485,6 +485,7 @@ New System.Globalization.CultureInfo("en-US")
                             ' The report counts as failed when the subject did not pass or either
                             ' dirty flag is set. This decides which print option applies.
                             DisplayResult(Not bPass Or bAutodirty Or bfirstdirty, ReportUp, frmReportHTML)
+                            fReportHTML = frmReportHTML
                             MsgBox(NoResultMSG, MsgBoxStyle.OkOnly, "Analysis Response")
                             bUploading = False
                             NoResultMSG = ""

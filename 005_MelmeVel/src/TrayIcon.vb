@@ -81,7 +81,7 @@ Public Class TrayIcon
             Me.Visible = True
 
             Dim x As New FromWatch
-            x.a(frmTray, bHTMLWinOpen, frmReportHTML)
+            x.FromWatch(frmTray, bHTMLWinOpen, frmReportHTML)
             If x.bKill Then GoAway()
             x = Nothing
 

@@ -16,6 +16,8 @@ typedef void MonoObject;
 extern void *mono_get_root_domain(void);
 extern void *mono_thread_attach(void *domain);
 extern void mono_thread_detach(void *thread);
+extern void *mono_threads_enter_gc_safe_region_unbalanced(void **stackdata);
+extern void mono_threads_exit_gc_safe_region_unbalanced(void *cookie, void **stackdata);
 extern void *mono_get_corlib(void);
 extern void *mono_image_loaded(const char *name);
 extern MonoObject *mono_object_new(void *domain, void *klass);
@@ -48,6 +50,7 @@ static int32_t handle;                /* handle of the installed hook */
 static Display *dpy;
 static pthread_t reader;
 static int stopfd[2];
+static void *control;                 /* System.Windows.Forms.Control */
 static uint32_t ctl, cb;              /* GC handles: control on the hooking thread, its callback */
 static struct { int32_t wParam; KBDLLHOOKSTRUCT k; } queue[64];
 static int qhead, qtail;
@@ -76,9 +79,7 @@ static void deliver(void)
 static void *read_keys(void *arg)
 {
     (void)arg;
-    void *domain = mono_get_root_domain();
-    void *thread = mono_thread_attach(domain);
-    void *control = mono_class_from_name(mono_image_loaded("System.Windows.Forms"), "System.Windows.Forms", "Control");
+    void *thread = mono_thread_attach(mono_get_root_domain()), *stackdata;
     struct pollfd fds[2] = { { ConnectionNumber(dpy), POLLIN, 0 }, { stopfd[0], POLLIN, 0 } };
     for (;;) {
         while (XPending(dpy)) {
@@ -101,7 +102,11 @@ static void *read_keys(void *arg)
                 invoke(control, "BeginInvoke", 1, mono_gchandle_get_target(ctl), args);
             }
         }
-        if (poll(fds, 2, -1) < 0) continue;
+        /* while it waits, the thread is in a GC-safe region, so a garbage collection does not wait on it */
+        void *cookie = mono_threads_enter_gc_safe_region_unbalanced(&stackdata);
+        int n = poll(fds, 2, -1);
+        mono_threads_exit_gc_safe_region_unbalanced(cookie, &stackdata);
+        if (n < 0) continue;
         if (fds[1].revents) break;
     }
     mono_thread_detach(thread);
@@ -117,7 +122,7 @@ int32_t SetWindowsHookExA(int32_t idHook, HOOKPROC lpfn, int32_t hmod, int32_t d
     void *domain = mono_get_root_domain();
     void *forms = mono_image_loaded("System.Windows.Forms");
     if (!forms) { XCloseDisplay(dpy); dpy = NULL; return 0; }
-    void *control = mono_class_from_name(forms, "System.Windows.Forms", "Control");
+    control = mono_class_from_name(forms, "System.Windows.Forms", "Control");
     MonoObject *c = mono_object_new(domain, control);
     mono_runtime_object_init(c);
     invoke(control, "get_Handle", 0, c, NULL);
@@ -153,7 +158,7 @@ int32_t UnhookWindowsHookEx(int32_t hHook)
     MonoObject *c = mono_gchandle_get_target(ctl);
     uint8_t disposing = 1;
     void *args[1] = { &disposing };
-    invoke(mono_class_from_name(mono_image_loaded("System.Windows.Forms"), "System.Windows.Forms", "Control"), "Dispose", 1, c, args);
+    invoke(control, "Dispose", 1, c, args);
     mono_gchandle_free(ctl); mono_gchandle_free(cb);
     return 1;
 }
