@@ -55,6 +55,13 @@ static uint32_t ctl, cb;              /* GC handles: control on the hooking thre
 static struct { int32_t wParam; KBDLLHOOKSTRUCT k; } queue[64];
 static int qhead, qtail;
 
+/* a key another client has grabbed already is left to it */
+static int ignore_error(Display *d, XErrorEvent *e)
+{
+    (void)d; (void)e;
+    return 0;
+}
+
 static MonoObject *invoke(void *klass, const char *name, int n, MonoObject *obj, void **args)
 {
     void *m = mono_class_get_method_from_name(klass, name, n);
@@ -133,11 +140,17 @@ int32_t SetWindowsHookExA(int32_t idHook, HOOKPROC lpfn, int32_t hmod, int32_t d
     ctl = mono_gchandle_new(c, 0);
     cb = mono_gchandle_new(invoke(marshal, "GetDelegateForFunctionPointer", 2, NULL, args), 0);
     Window root = DefaultRootWindow(dpy);
+    XSync(dpy, False);
+    XErrorHandler previous = XSetErrorHandler(ignore_error);
+    /* each modifier combination on its own, so a combination another client holds (a window manager's
+       Control+F12) stays with it and the rest are still seen */
     for (unsigned i = 0; i < NKEYS; i++) {
         KeyCode code = XKeysymToKeycode(dpy, keys[i].sym);
-        if (code) XGrabKey(dpy, code, AnyModifier, root, True, GrabModeAsync, GrabModeAsync);
+        for (unsigned mods = 0; code && mods < 256; mods++)
+            XGrabKey(dpy, code, mods, root, True, GrabModeAsync, GrabModeAsync);
     }
     XSync(dpy, False);
+    XSetErrorHandler(previous);
     pthread_mutex_lock(&lock);
     proc = lpfn; qhead = qtail = 0; handle++;
     pthread_mutex_unlock(&lock);
