@@ -13,7 +13,7 @@
 
 /* the few Mono embedding functions used (exported by the mono runtime that loads this library) */
 typedef void MonoObject;
-extern void *mono_get_root_domain(void);
+extern void *mono_domain_get(void);
 extern void *mono_thread_attach(void *domain);
 extern void mono_thread_detach(void *thread);
 extern void *mono_threads_enter_gc_safe_region_unbalanced(void **stackdata);
@@ -50,7 +50,7 @@ static int32_t handle;                /* handle of the installed hook */
 static Display *dpy;
 static pthread_t reader;
 static int stopfd[2];
-static void *control;                 /* System.Windows.Forms.Control */
+static void *domain, *control;        /* the hooking thread's application domain, System.Windows.Forms.Control */
 static uint32_t ctl, cb;              /* GC handles: control on the hooking thread, its callback */
 static struct { int32_t wParam; KBDLLHOOKSTRUCT k; } queue[64];
 static int qhead, qtail;
@@ -86,7 +86,7 @@ static void deliver(void)
 static void *read_keys(void *arg)
 {
     (void)arg;
-    void *thread = mono_thread_attach(mono_get_root_domain()), *stackdata;
+    void *thread = mono_thread_attach(domain), *stackdata;
     struct pollfd fds[2] = { { ConnectionNumber(dpy), POLLIN, 0 }, { stopfd[0], POLLIN, 0 } };
     for (;;) {
         while (XPending(dpy)) {
@@ -126,7 +126,7 @@ int32_t SetWindowsHookExA(int32_t idHook, HOOKPROC lpfn, int32_t hmod, int32_t d
     if (idHook != WH_KEYBOARD_LL || !lpfn || proc) return 0;
     if (!(dpy = XOpenDisplay(NULL))) return 0;
     /* a control with a handle on the calling thread, and a MethodInvoker that calls deliver() */
-    void *domain = mono_get_root_domain();
+    domain = mono_domain_get();
     void *forms = mono_image_loaded("System.Windows.Forms");
     if (!forms) { XCloseDisplay(dpy); dpy = NULL; return 0; }
     control = mono_class_from_name(forms, "System.Windows.Forms", "Control");
