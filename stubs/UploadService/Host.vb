@@ -25,14 +25,17 @@ Module Program
         If String.IsNullOrEmpty(data) Then data = Path.Combine(appDir, "UploadService.data.xml")
         ' The ASP.NET app domain reads the data file path from the process environment.
         Environment.SetEnvironmentVariable("UPLOADSERVICE_DATA", Path.GetFullPath(data))
-        ' ASP.NET finds the service class only in a .dll in bin/ of the application folder.
-        Dim self = GetType(Program).Assembly.Location, dll = Path.Combine(appDir, "bin", "UploadService.dll")
+        ' ASP.NET finds the service class only in a .dll in bin/ of the application folder. Each port
+        ' gets its own folder, so that one instance starting does not restart another's application.
+        Dim webDir = Path.Combine(Path.GetTempPath(), "UploadService-" & port)
+        Dim self = GetType(Program).Assembly.Location, dll = Path.Combine(webDir, "bin", "UploadService.dll")
         Directory.CreateDirectory(Path.GetDirectoryName(dll))
+        File.Copy(Path.Combine(appDir, "UploadService.asmx"), Path.Combine(webDir, "UploadService.asmx"), True)
         If Not File.Exists(dll) OrElse File.GetLastWriteTimeUtc(dll) <> File.GetLastWriteTimeUtc(self) Then
             File.Copy(self, dll, True)
             File.SetLastWriteTimeUtc(dll, File.GetLastWriteTimeUtc(self))
         End If
-        Dim host = CType(ApplicationHost.CreateApplicationHost(GetType(Worker), "/", appDir), Worker)
+        Dim host = CType(ApplicationHost.CreateApplicationHost(GetType(Worker), "/", webDir), Worker)
         ' Warm up: the first request loads the service class, so "listening" means ready.
         host.Process("GET", "UploadService.asmx", "WSDL", New String() {}, New Byte() {})
         Dim listener As New HttpListener
