@@ -188,9 +188,9 @@ Partial Public Class STUploader
             CurrentFileStartDate = DateTime.Parse(lines(2) & " " & lines(4), culture, Globalization.DateTimeStyles.NoCurrentDateDefault)
             lblUploadStartTime.Text = lines(4)
             ' Split runs on CR and LF as separate characters, so a CRLF file gives an empty entry
-            ' after every line. That is why the header is read only at even indexes. For example,
-            ' 212 entries give (212 - 12) / 2 = 100 recorded values.
-            lblUploadRecorded.Text = Math.Floor((lines.Length - 12) / 2).ToString
+            ' after every line. That is why the header is read only at even indexes. The 7 header
+            ' lines take 14 entries, so 215 entries give (215 - 14) / 2 = 100 recorded values.
+            lblUploadRecorded.Text = Math.Floor((lines.Length - 14) / 2).ToString
 
             ' Turns the text into the "@"-separated form that AddContent produces when
             ' KV_AUTOUPLOAD is set, so file uploads and watch uploads share one separator.

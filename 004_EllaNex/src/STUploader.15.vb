@@ -566,10 +566,12 @@ Partial Public Class STUploader
 
     End Sub
 
-    Private Sub lstUnAssignWatch_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lstUnAssignWatch.ColumnClick
+    Private Sub lstUnAssignWatch_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lstUnAssignWatch.ColumnClick, LstSelectOfficer.ColumnClick, lstAddOfficer.ColumnClick, lstAssignSTHomeSubjects.ColumnClick, _
+        lstAssignSubjects.ColumnClick, lstAssignWatch.ColumnClick, lstAssignments.ColumnClick, lstModifySTHome.ColumnClick, lstSTHomeAssign.ColumnClick, lstSTHomeDeAssign.ColumnClick, lvDeleted.ColumnClick
         Dim sorter As New LstSort
         sorter.column = e.Column
-        sorter.AsDate = False
+        ' Column 1 of lvDeleted holds the deletion date.
+        sorter.AsDate = sender Is lvDeleted AndAlso e.Column = 1
         sorter.AsMonth = False
 
         Try
@@ -643,6 +645,184 @@ Partial Public Class STUploader
             CurrentSTKiosk = frm.nSTKiosk
         End If
         frm = Nothing
+    End Sub
+
+    Private Sub mnuFromActiWatch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFromActiWatch.Click
+        If bUploading Then
+            MsgBox("Upload already in progress.", MsgBoxStyle.OkOnly, "Working")
+            Exit Sub
+        End If
+        WatchType = "ActiWatch"
+        UploadWatch()
+    End Sub
+
+    Private Sub mnuBatActiWatch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBatActiWatch.Click
+        WatchType = "ActiWatch"
+        BatteryDate()
+    End Sub
+
+    Private Sub mnuBatLogger_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBatLogger.Click
+        WatchType = "MotionLogger"
+        BatteryDate()
+    End Sub
+
+    ''' <summary>
+    ''' Writes the battery-fitted date picked in GetDate to the watch on the reader.
+    ''' </summary>
+    Private Sub BatteryDate()
+        Dim frm As New GetDate
+        If frm.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        ReadWatch.SetWatchType(WatchType)
+        ReadWatch.OpenReader(KV_COMPORT)
+        If ReadWatch.ChangeBattery(frm.dDate.ToString("MM/dd/yy")) Then
+            MsgBox("Battery fitted date of " & WatchType & " set to " & frm.dDate.ToString("MM/dd/yy") & ".", MsgBoxStyle.OkOnly, "Change Battery")
+        Else
+            MsgBox("Cannot set battery fitted date." & vbCrLf & ReadWatch.GetErrorMsg(), MsgBoxStyle.OkOnly, "Change Battery")
+        End If
+    End Sub
+
+    Private Sub mnuAssignWatch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAssignWatch.Click
+        SetFrame("fraAssignWatches")
+        gbAssignSubject.Visible = True
+        gbRepair.Visible = False
+        gbUnAssignWatch.Visible = False
+        gbInitializeWatch.Visible = False
+        lstAssignWatch.Clear()
+        mIntSelectedCol = -1
+        mAltSort = False
+        Application.DoEvents()
+        Try
+            UTCUpdate()
+            dsData = Nothing
+            If Not Services.GetSTSubjects(KV_USER, KV_PWD, CurrentUTCOffset, dsData) OrElse dsData Is Nothing Then
+                MsgBox("There are no available TalroTia subjects.", MsgBoxStyle.OkOnly, "No Talrotia Subjects")
+                ClearFrames()
+                Exit Sub
+            End If
+            lstAssignWatch.Columns.Add("Subject ID", 100)
+            lstAssignWatch.Columns.Add("Last Name", 200)
+            lstAssignWatch.Columns.Add("First Name", 200)
+            lstAssignWatch.Columns.Add("Schedule", 120)
+            ' Each row keeps its subject's DataRow in Tag for btnSelectSubject_Click.
+            For Each dr As DataRow In dsData.Tables(0).Rows
+                Dim lvi As New ListViewItem(CStr(dr("Subject")).Trim)
+                lvi.SubItems.Add(If(IsDBNull(dr("LastName")), "", CStr(dr("LastName")).Trim))
+                lvi.SubItems.Add(If(IsDBNull(dr("FirstName")), "", CStr(dr("FirstName")).Trim))
+                lvi.SubItems.Add(Schedule(Math.Max(0, CInt(dr("nSchedule")))))
+                lvi.Tag = dr
+                lstAssignWatch.Items.Add(lvi)
+            Next
+        Catch ex As Exception
+            MsgBox("Failure connecting to service.example site." & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "Connection Error")
+            ClearFrames()
+        End Try
+    End Sub
+
+    Private Sub btnSelectSubject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectSubject.Click
+        If lstAssignWatch.SelectedItems.Count = 0 Then
+            MsgBox("Select a subject to assign a watch to.", MsgBoxStyle.OkOnly, "No Selection")
+            Exit Sub
+        End If
+        Dim dr As DataRow = CType(lstAssignWatch.SelectedItems(0).Tag, DataRow)
+        Try
+            CurrentSubjectID = CInt(dr("nSubjectID"))
+            CurrentSubject = CStr(dr("Subject")).Trim
+            CurrentLastName = lstAssignWatch.SelectedItems(0).SubItems(1).Text
+            CurrentFirstname = lstAssignWatch.SelectedItems(0).SubItems(2).Text
+            CurrentSchedule = Math.Max(0, CInt(dr("nSchedule")))
+            lblSubject.Text = CurrentSubject
+            lblLastName.Text = CurrentLastName
+            lblFirstName.Text = CurrentFirstname
+            lblDOB.Text = If(IsDBNull(dr("ddob")), "", Date.Parse(CStr(dr("ddob")), culture, Globalization.DateTimeStyles.NoCurrentDateDefault).ToString("MM/dd/yyyy"))
+            lblClass.Text = JobClassification(CInt(dr("nJobClassification")))
+            lblClass2.Text = Classification(CInt(dr("nClassification")))
+            lblSchedule.Text = Schedule(CurrentSchedule)
+        Catch ex As Exception
+            MsgBox("Failure connecting to service.example site." & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "Connection Error")
+            Exit Sub
+        End Try
+        lbAssignUnitID.Text = ""
+        lblAssignBattery.Text = ""
+        lblAssignLife.Text = ""
+        tbAssignWatchProgress.Text = ""
+        dudWatchType.SelectedItem = WatchType
+        gbAssignSubject.Visible = False
+        gbInitializeWatch.Visible = True
+    End Sub
+
+    Private Sub btnDoneSelectSubject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDoneSelectSubject.Click
+        ClearFrames()
+    End Sub
+
+    ''' <summary>
+    ''' Reads the watch on the reader, assigns it to the selected subject from the server's time,
+    ''' then configures and starts it as FromWatch restarts a watch whose assignment was lost.
+    ''' </summary>
+    Private Sub btnInitialize_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInitialize.Click
+        If bUploading Then Exit Sub
+        WatchType = CStr(dudWatchType.SelectedItem)
+        ReadWatch.CancelFlag(False)
+        bUploading = True
+        tbAssignWatchProgress.Text = "Looking for Watch ..."
+        Application.DoEvents()
+        Try
+            ReadWatch.SetWatchType(WatchType)
+            ReadWatch.OpenReader(KV_COMPORT)
+            While Not ReadWatch.ReadInfo(watchinfo)
+                If ReadWatch.bParseError Then Throw New Exception(ReadWatch.GetErrorMsg())
+                If ReadWatch.WaitForDeviceOrCancel(Me, If(WatchType = "AX3", "Attach the AX3 watch to a USB cable.", "Place " & WatchType & " on the reader and check alignment."), MsgBoxStyle.OkCancel, "No Watch") = MsgBoxResult.Cancel Then bUploading = False
+                Application.DoEvents()
+                If Not bUploading Then
+                    tbAssignWatchProgress.Text = "Initialization Cancelled"
+                    Exit Sub
+                End If
+            End While
+            lbAssignUnitID.Text = watchinfo.UnitID
+            lblAssignBattery.Text = watchinfo.Battery
+            lblAssignLife.Text = If(WatchType = "AX3", Math.Max(0, watchinfo.BatteryLife) & " Cycles / " & watchinfo.BatteryPercent & "%", Math.Max(0, watchinfo.BatteryLife - If(WatchType = "ActiWatch", 30, 0)) & " Days ")
+            CurrentUnitID = watchinfo.UnitID
+            CurrentFileStartDate = GetServerDate()
+            tbAssignWatchProgress.Text = "Assigning Watch To Subject ..."
+            Application.DoEvents()
+            If Not Services.AssignWatch(KV_USER, KV_PWD, CurrentSubjectID, CurrentUnitID, CurrentFileStartDate.ToString("MM/dd/yy hh:mmtt")) Then
+                tbAssignWatchProgress.Text = "Assigning Watch Failed"
+                MsgBox("Cannot assign Watch to subject." & vbCrLf & "Contact TalroTia Customer Service.", MsgBoxStyle.OkOnly, "Error")
+                bUploading = False
+                Exit Sub
+            End If
+            watchinfo.SubjectID = watchinfo.UnitID
+            watchinfo.Epoch = 4
+            watchinfo.StartDate = CurrentFileStartDate.ToString("MM/dd/yy")
+            watchinfo.StartTime = CurrentFileStartDate.ToString("HH:mm")
+            tbAssignWatchProgress.Text = "Configuring Watch ..."
+            Application.DoEvents()
+            While Not ReadWatch.ConfigureAndStartWatch(watchinfo)
+                tbAssignWatchProgress.Text = "Configuring Watch Failed"
+                If MsgBox("Watch failed initialization." & vbCrLf & ReadWatch.GetErrorMsg() & vbCrLf & "Do you wish to retry?", MsgBoxStyle.OkCancel, "Initialization") = MsgBoxResult.Cancel Or Not bUploading Then
+                    bUploading = False
+                    Exit Sub
+                End If
+            End While
+        Catch ex As Exception
+            tbAssignWatchProgress.Text = "Initialization Failed"
+            MsgBox("Error initializing Watch." & vbCrLf & ex.Message, MsgBoxStyle.OkOnly, "Error")
+            bUploading = False
+            Exit Sub
+        End Try
+        tbAssignWatchProgress.Text = "Configuring Watch Completed"
+        MsgBox(WatchType & " is initialized." & vbCrLf & "Remove " & WatchType & " from reader.", MsgBoxStyle.OkOnly, "Initialization")
+        bUploading = False
+    End Sub
+
+    ''' <summary>
+    ''' Stops a running initialization as btnUploadCancel_Click stops an upload, and goes back to the
+    ''' subject list.
+    ''' </summary>
+    Private Sub btnInitCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnInitCancel.Click
+        bUploading = False
+        ReadWatch.CancelFlag(True)
+        gbInitializeWatch.Visible = False
+        gbAssignSubject.Visible = True
     End Sub
 
 End Class
