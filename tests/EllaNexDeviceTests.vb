@@ -75,17 +75,13 @@ Public Class EllaNexDeviceTests
             shown.Add(d.Text & ": " & msg)
             Dim want = If(answer(d.Text & ": " & msg), "OK")
             If want.Contains("/") Then ' a file dialog: the file name goes into its editable combo box
-                Controls(d).OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = want
+                AllControls(d).OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = want
                 want = "Open"
             End If
-            Dim btn = Controls(d).OfType(Of Button).FirstOrDefault(Function(b) b.Text = want OrElse (want = "OK" AndAlso b.Text = "Select"))
+            Dim btn = AllControls(d).OfType(Of Button).FirstOrDefault(Function(b) b.Text = want OrElse (want = "OK" AndAlso b.Text = "Select"))
             If btn IsNot Nothing Then btn.PerformClick() Else d.DialogResult = DialogResult.OK
         Next
     End Sub
-
-    Private Shared Function Controls(ByVal c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Controls(x)))
-    End Function
 
     ''' <summary>Starts answering dialogs on the thread that runs the handlers.</summary>
     Private Sub Watching()
@@ -165,7 +161,7 @@ Public Class EllaNexDeviceTests
     End Function
 
     Private Function Report() As String
-        Return String.Join(" ", Controls(frm.frmreporthtml).Select(Function(c) c.Text))
+        Return String.Join(" ", AllControls(frm.frmreporthtml).Select(Function(c) c.Text))
     End Function
 
     <Fact>

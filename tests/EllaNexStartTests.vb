@@ -49,10 +49,7 @@ Public Class EllaNexStartTests
     Private Const Password As String = "abc123"
 
     Shared Sub New()
-        ' Mono keeps the registry in files; this test process gets a store of its own.
-        If Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH") Is Nothing Then
-            Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Path.GetTempPath(), "ellanex-tests-registry-" & Process.GetCurrentProcess().Id))
-        End If
+        UsePrivateRegistry()
     End Sub
 
     Public Sub New(service As UploadServiceStandIn)

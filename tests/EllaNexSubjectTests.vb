@@ -20,10 +20,7 @@ Public Class EllaNexSubjectTests
     Private WithEvents tmr As New Timer With {.Interval = 100}
 
     Shared Sub New()
-        ' The registry store of this test process, as EllaNexStartTests has it.
-        If Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH") Is Nothing Then
-            Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Path.GetTempPath(), "ellanex-tests-registry-" & Process.GetCurrentProcess().Id))
-        End If
+        UsePrivateRegistry()
     End Sub
 
     Public Sub New(svc As UploadServiceStandIn)
@@ -209,10 +206,6 @@ Public Class EllaNexSubjectTests
         Assert.Equal(4, CInt(o!nBACEmail) And 4)
     End Sub
 
-    Private Shared Function All(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(All(x)))
-    End Function
-
     ' An answer that sets up a dialog of type T, then presses one of its buttons.
     Private Shared Function Press(Of T As Form)(btn As Func(Of T, Button), Optional setup As Action(Of T) = Nothing) As Action(Of Form)
         Return Sub(d)
@@ -248,7 +241,7 @@ Public Class EllaNexSubjectTests
         FillNew("AN2")
         Answer(Sub(d)
                    Dim iw = CType(d, IntakeWorksheet)
-                   For Each g In All(d).OfType(Of RadioButton).GroupBy(Function(rb) rb.Parent) : g.First().Checked = True : Next
+                   For Each g In AllControls(d).OfType(Of RadioButton).GroupBy(Function(rb) rb.Parent) : g.First().Checked = True : Next
                    iw.rbMedsPainY.Checked = True
                    iw.tbJob.Text = "Driver"
                    iw.btnMedications.PerformClick()

@@ -22,9 +22,7 @@ Public MustInherit Class MelmeVelRun
     Protected tray As TrayIcon
 
     Shared Sub New()
-        If Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH") Is Nothing Then
-            Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Path.GetTempPath(), "melmevel-tests-registry-" & Process.GetCurrentProcess().Id))
-        End If
+        UsePrivateRegistry()
     End Sub
 
     Protected Sub New(svc As UploadServiceStandIn, dk As DockFixture)
@@ -72,10 +70,6 @@ Public MustInherit Class MelmeVelRun
             If b IsNot Nothing Then b.PerformClick() Else f.Close()
         Next
     End Sub
-
-    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
 
     ''' <summary>Runs the message loop until done() holds (false after the seconds given).</summary>
     Protected Shared Function Pump(done As Func(Of Boolean), seconds As Integer) As Boolean
