@@ -42,7 +42,7 @@ Public Class EllaNexSubjectTests
     End Sub
 
     ' Each new dialog gets the next queued answer, run after the tick so that it may click
-    ' buttons that open further dialogs; one left open for 20 s is closed.
+    ' buttons that open further dialogs; one left open for 20 s is closed. A dialog shown again counts as new.
     Private Sub tmr_Tick(sender As Object, e As EventArgs) Handles tmr.Tick
         For Each d In Application.OpenForms.Cast(Of Form).Where(Function(o) o.Modal AndAlso o.Visible).ToList()
             If handled.ContainsKey(d) Then
@@ -50,6 +50,7 @@ Public Class EllaNexSubjectTests
                 Continue For
             End If
             handled(d) = Now
+            AddHandler d.VisibleChanged, Sub(o, a) If Not CType(o, Form).Visible Then handled.Remove(CType(o, Form))
             Seen.Add(d.Text)
             If Answers.Count = 0 Then
                 d.DialogResult = DialogResult.OK
@@ -234,6 +235,32 @@ Public Class EllaNexSubjectTests
         Dim r = Subject("AN1")
         Assert.Equal({"Lee", "NgAN1", "03/04/1981", "lee@example.com", "1"}, {r!FirstName, r!LastName, r!ddob, r!STEmail, r!nClassification.ToString()})
         Assert.False(f.fraAddSubject.Visible)
+    End Sub
+
+    ' The three alternate e-mail lists share one list: removing the last address, a second add and
+    ' a click in the Modify frame's list each ended the program under Mono.
+    <Fact>
+    Public Sub Subjects_AlternateEmails_TwoAddsInARowThenModifyByClickingAnAddress()
+        FillNew("AE1")
+        For Each a In {"a@example.com", "b@example.com", "c@example.com"}
+            f.tbAddInputEmail.Text = a
+            f.btnAddAddEmail.PerformClick()
+        Next
+        f.lbAddEmail.SelectedIndex = 2
+        f.btnAddRemoveEmail.PerformClick()
+        f.btnAddSubject.PerformClick()
+        FillNew("AE2")
+        f.tbAddInputEmail.Text = "d@example.com"
+        f.btnAddAddEmail.PerformClick()
+        f.btnAddSubject.PerformClick()
+        Assert.Equal({"a@example.com;b@example.com", "d@example.com"}, {Subject("AE1")!STEmail, Subject("AE2")!STEmail})
+        Answer(SearchFor("NgAE1"))
+        f.mnuSearchSubject.PerformClick()
+        f.lbModEmail.SelectedIndex = 0
+        f.btnModRemoveEmail.PerformClick()
+        f.btnModSubject.PerformClick()
+        Assert.Equal({"Subject Informtion", "Subject Informtion", "Search For Subject", "Subject Informtion"}, Seen)
+        Assert.Equal("b@example.com", Subject("AE1")!STEmail)
     End Sub
 
     <Fact>

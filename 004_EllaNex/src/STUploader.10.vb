@@ -330,7 +330,7 @@ Partial Public Class STUploader
         CurrentDefaultEmail = Not mnuNoEmail.Checked
 
         chkModDefaultEmail.Checked = CurrentDefaultEmail
-        lbModEmail.DataSource = CurrentEmail
+        lbModEmail.DataSource = CurrentEmail.ToArray
 
         tbModDOB.Text = ""
 

@@ -307,7 +307,7 @@ Partial Public Class STUploader
         CurrentEmail.Clear()
         CurrentDefaultEmail = Not mnuNoEmail.Checked
         chkAddPPDefaultEmail.Checked = CurrentDefaultEmail
-        lbAddPPEmail.DataSource = CurrentEmail
+        lbAddPPEmail.DataSource = CurrentEmail.ToArray
         tbAddPPDOB.Text = ""
         lblAddPPSubject.DataBindings.Clear()
         tbAddPPFirstName.DataBindings.Clear()
@@ -553,10 +553,10 @@ Partial Public Class STUploader
                     If (InStr(tbAddInputEmail.Text, "@", CompareMethod.Text) <> 0) And (InStr(tbAddInputEmail.Text, ".", CompareMethod.Text) <> 0) Then
                         If Not FindEmail(CurrentEmail, tmpstring) Then
                             CurrentEmail.Add(String.Copy(tmpstring))
-                            ' The data source is set to Nothing first so the list box rereads the
-                            ' list. Reassigning the same list alone does not refresh it.
+                            ' Each list box gets its own copy of the list, so that it keeps no
+                            ' position that a shorter list no longer has.
                             lbAddEmail.DataSource = Nothing
-                            lbAddEmail.DataSource = CurrentEmail
+                            lbAddEmail.DataSource = CurrentEmail.ToArray
                         End If
                     Else
                         MsgBox("Invalid email address.", , "Email Address Error")
@@ -573,7 +573,7 @@ Partial Public Class STUploader
                         If Not FindEmail(CurrentEmail, tmpstring) Then
                             CurrentEmail.Add(String.Copy(tmpstring))
                             lbAddPPEmail.DataSource = Nothing
-                            lbAddPPEmail.DataSource = CurrentEmail
+                            lbAddPPEmail.DataSource = CurrentEmail.ToArray
                         End If
                     Else
                         MsgBox("Invalid email address.", , "Email Address Error")
@@ -590,7 +590,7 @@ Partial Public Class STUploader
                         If Not FindEmail(CurrentEmail, tmpstring) Then
                             CurrentEmail.Add(String.Copy(tmpstring))
                             lbModEmail.DataSource = Nothing
-                            lbModEmail.DataSource = CurrentEmail
+                            lbModEmail.DataSource = CurrentEmail.ToArray
                         End If
                     Else
                         MsgBox("Invalid email address.", , "Email Address Error")
@@ -614,7 +614,7 @@ Partial Public Class STUploader
                 If IDX < 0 Then Exit Sub
                 CurrentEmail.RemoveAt(IDX)
                 lbAddEmail.DataSource = Nothing
-                lbAddEmail.DataSource = CurrentEmail
+                lbAddEmail.DataSource = CurrentEmail.ToArray
                 ' Removing the last address ticks the default e-mail option again unless No Email
                 ' is checked in the menu.
                 If CurrentEmail.Count = 0 And Not mnuNoEmail.Checked Then chkAddDefaultEmail.Checked = True
@@ -623,14 +623,14 @@ Partial Public Class STUploader
                 If IDX < 0 Then Exit Sub
                 CurrentEmail.RemoveAt(IDX)
                 lbAddPPEmail.DataSource = Nothing
-                lbAddPPEmail.DataSource = CurrentEmail
+                lbAddPPEmail.DataSource = CurrentEmail.ToArray
                 If CurrentEmail.Count = 0 And Not mnuNoEmail.Checked Then chkAddPPDefaultEmail.Checked = True
             Case 2  'modify
                 IDX = lbModEmail.SelectedIndex
                 If IDX < 0 Then Exit Sub
                 CurrentEmail.RemoveAt(IDX)
                 lbModEmail.DataSource = Nothing
-                lbModEmail.DataSource = CurrentEmail
+                lbModEmail.DataSource = CurrentEmail.ToArray
                 If CurrentEmail.Count = 0 And Not mnuNoEmail.Checked Then chkModDefaultEmail.Checked = True
         End Select
     End Sub

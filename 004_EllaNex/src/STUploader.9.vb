@@ -275,7 +275,7 @@ Partial Public Class STUploader
 
                 'Turn off any datasource currently on list 
                 lbAddPPEmail.DataSource = Nothing
-                lbAddPPEmail.DataSource = CurrentEmail
+                lbAddPPEmail.DataSource = CurrentEmail.ToArray
             Case 2
                 'pull the emails from the database
                 Dim strEmailList As String
@@ -307,7 +307,7 @@ Partial Public Class STUploader
 
                 'Turn off any datasource currently on list
                 lbModEmail.DataSource = Nothing
-                lbModEmail.DataSource = CurrentEmail
+                lbModEmail.DataSource = CurrentEmail.ToArray
         End Select
 
 
@@ -498,7 +498,7 @@ Partial Public Class STUploader
         CurrentEmail.Clear()
         CurrentDefaultEmail = Not mnuNoEmail.Checked
         chkAddDefaultEmail.Checked = CurrentDefaultEmail
-        lbAddEmail.DataSource = CurrentEmail
+        lbAddEmail.DataSource = CurrentEmail.ToArray
         tbAddDOB.Text = ""
 
         CurrentSubjectID = 0
