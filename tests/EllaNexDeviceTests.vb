@@ -167,12 +167,14 @@ Public Class EllaNexDeviceTests
     <Fact>
     Public Sub UploadFromActiWatch()
         Dim s = AssignedWatch(20002, 4300)
+        File.AppendAllLines(fx.Dock, {"WasReset=0001"})
         frm.mnuEnableDisplay.Checked = True
         Menu(frm.mnuFromActiWatch)
         Assert.Contains(shown, Function(d) d.StartsWith("Analysis Response: Data ") AndAlso d.Contains("Receipt T"))
         Assert.Equal("Results for " & s & " - Eve Fox", frm.frmreporthtml.Text)
         Assert.True(frm.frmreporthtml.Visible)
         Assert.Contains("F9820002", Report())
+        Assert.True(bAutodirty)
         Assert.Equal(Now.ToString("dd/MM/yy", En), DockState("Start").Substring(0, 8))
         Assert.False(bUploading)
     End Sub

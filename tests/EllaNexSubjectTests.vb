@@ -192,18 +192,19 @@ Public Class EllaNexSubjectTests
     End Sub
 
     <Fact>
-    Public Sub Options_MobileBreathOptions_AreStoredForTheCustomer()
+    Public Sub Options_MobileBreathOptions_AreStoredForTheCustomerAndReadBack()
+        Dim back As Boolean() = Nothing
         Answer(Sub(d)
                    Dim mb = CType(d, MBOptions)
                    mb.chk2HrBAC.Checked = True
-                   mb.chkNotSet.Checked = False
                    mb.chkFail.Checked = True
                    mb.btnDone.PerformClick()
-               End Sub)
+               End Sub,
+               Press(Of MBOptions)(Function(m) m.btnCancel, Sub(m) back = {m.chk2HrBAC.Checked, m.chkFail.Checked, m.chkPass.Checked, m.chkNotSet.Checked}))
         f.mnuMBOptions.PerformClick()
-        Dim o = Table("Options").Single(Function(r) CInt(r!nTypeID) = 0)
-        Assert.NotEqual(0, CInt(o!n2hr))
-        Assert.Equal(4, CInt(o!nBACEmail) And 4)
+        f.mnuMBOptions.PerformClick()
+        Assert.Equal({"MobileBreath Options", "MobileBreath Options"}, Seen)
+        Assert.Equal({True, True, False, False}, back)
     End Sub
 
     ' An answer that sets up a dialog of type T, then presses one of its buttons.
@@ -329,6 +330,24 @@ Public Class EllaNexSubjectTests
         f.btnModSubject.PerformClick()
         Dim r = Subject("SM1")
         Assert.Equal({"Max", "pat@example.com", "2"}, {r!FirstName, r!STEmail, r!nClassification.ToString()})
+    End Sub
+
+    <Fact>
+    Public Sub Subjects_Modify_SavedTwice_KeepsOneScheduleRowPerDay()
+        Dim id = NewSubject("LS1", "Wren")
+        Services.AddLifeStyle(KV_USER, KV_PWD, id, 420, 30, -1, 0, -1, 0, 1)
+        Answer(SearchFor("Wren"))
+        f.mnuSearchSubject.PerformClick()
+        For Each t In {480, 540}
+            Answer(Press(Of LifeStyle)(Function(l) l.btnDone, Sub(l)
+                                                                  l.lvWHB.Items(0).Selected = True
+                                                                  l.btnEditWHB.PerformClick()
+                                                              End Sub),
+                   Press(Of LifeStyleWHB)(Function(w) w.btnAccept, Sub(w) w.dtpWT.Value = Today.AddMinutes(t)))
+            f.btnModLifeStyle.PerformClick()
+            f.btnModSubject.PerformClick()
+        Next
+        Assert.Equal({"1 540"}, Table("LifeStyle").Where(Function(r) CInt(r!nSubjectID) = id).Select(Function(r) r!nDay & " " & r!WTStartTime))
     End Sub
 
     <Fact>

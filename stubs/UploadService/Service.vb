@@ -155,17 +155,17 @@ Public Class UploadService
         Return Rows("Options").FirstOrDefault(Function(r) CInt(r!nID) = nID AndAlso CInt(r!nTypeID) = nTypeID)
     End Function
 
-    ' Not set: n2hr 0, nBACEmail 16, nMissedEmail 4.
+    ' Not set: n2hr 0, nBACEmail 16, nMissedEmail 4; the customer level has no level above it, so nothing is chosen there.
     Private Shared Function GetOpt(email As String, pwd As String, nID As Integer, nTypeID As Integer, col As String, ByRef value As Integer) As Boolean
         If Not Ok(email, pwd) Then Return False
         Dim r = Opt(nID, nTypeID)
-        value = If(r IsNot Nothing, CInt(r(col)), If(col = "n2hr", 0, If(col = "nBACEmail", 16, 4)))
+        value = If(r IsNot Nothing, CInt(r(col)), If(col = "n2hr" OrElse nTypeID = 0, 0, If(col = "nBACEmail", 16, 4)))
         Return True
     End Function
 
     Private Shared Function SetOpt(email As String, pwd As String, nID As Integer, nTypeID As Integer, col As String, value As Integer) As Boolean
         If Not Ok(email, pwd) Then Return False
-        Dim r = If(Opt(nID, nTypeID), Add("Options", "nID", nID, "nTypeID", nTypeID, "nBACEmail", 16, "nMissedEmail", 4))
+        Dim r = If(Opt(nID, nTypeID), Add("Options", "nID", nID, "nTypeID", nTypeID, "nBACEmail", If(nTypeID = 0, 0, 16), "nMissedEmail", If(nTypeID = 0, 0, 4)))
         r(col) = value
         Return Done()
     End Function
@@ -616,8 +616,14 @@ Public Class UploadService
         Return id
     End Function
 
+    ' One wake/home/bed row per subject and day: a day sent again replaces that row's times and keeps its id.
     <WebMethod> Public Function AddLifeStyle(email As String, pwd As String, nSubjectID As Integer, WTStartTime As Integer, WTWindow As Integer, HTStartTime As Integer, HTWindow As Integer, BTStartTime As Integer, BTWindow As Integer, nDay As Integer) As Integer
-        Return AddLife(email, pwd, nSubjectID, "WTStartTime", WTStartTime, "WTWindow", WTWindow, "HTStartTime", HTStartTime, "HTWindow", HTWindow, "BTStartTime", BTStartTime, "BTWindow", BTWindow, "nDay", nDay)
+        Dim nv = New Object() {"WTStartTime", WTStartTime, "WTWindow", WTWindow, "HTStartTime", HTStartTime, "HTWindow", HTWindow, "BTStartTime", BTStartTime, "BTWindow", BTWindow, "nDay", nDay}
+        Dim l = If(Ok(email, pwd), Rows("LifeStyle").FirstOrDefault(Function(r) CInt(r!nSubjectID) = nSubjectID AndAlso Not CBool(r!bFR) AndAlso CInt(r!nDay) = nDay), Nothing)
+        If l Is Nothing Then Return AddLife(email, pwd, nSubjectID, nv)
+        Put(l, nv)
+        Save()
+        Return CInt(l!nid)
     End Function
 
     <WebMethod> Public Function AddLifeStyleFR(email As String, pwd As String, nSubjectID As Integer, nType As Integer, StartTime As Integer, EndTime As Integer, Window As Integer, nDay As Integer) As Integer
@@ -783,7 +789,7 @@ Public Class UploadService
         While Not ScheduleDays(nSchedule).Contains(last.DayOfWeek) : last = last.AddDays(-1) : End While
         Dim from = last.AddHours(18), until = If(uploaded < uploaded.Date.AddHours(7), uploaded.AddHours(-1), uploaded.Date.AddHours(6))
         Dim pass = readable AndAlso samples.Count > 0 AndAlso start <= from AndAlso finish >= until
-        Dim reset = String.Equals(f(6).Trim(), "True", StringComparison.OrdinalIgnoreCase)
+        Dim reset = Val(f(6)) <> 0
         Dim span = from.ToString("MM/dd/yyyy HH:mm", US) & " - " & until.ToString("MM/dd/yyyy HH:mm", US)
         Dim text = If(pass, "Data accepted: it covers the scheduled period " & span & ".", "*Data incomplete: it does not cover the scheduled period " & span & ".")
         Dim data = If(readable AndAlso samples.Count > 0, start.ToString("MM/dd/yyyy HH:mm", US) & " - " & finish.ToString("MM/dd/yyyy HH:mm", US), "none")
