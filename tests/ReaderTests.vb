@@ -254,6 +254,13 @@ Public Class AX3Tests
         Assert.False(rd.ConfigureAndStartWatch(New WatchInfo))
         Assert.Equal("Device is locked", rd.GetErrorMsg())
     End Sub
+
+    <Fact>
+    Public Sub ConfigureAndStartWatchRefusesAFailedMemoryHealth()
+        Device("MemoryHealth=1")
+        Assert.False(rd.ConfigureAndStartWatch(New WatchInfo))
+        Assert.Contains("Memory health: FAILED", rd.GetErrorMsg())
+    End Sub
 End Class
 
 Public Class SpectrumTests

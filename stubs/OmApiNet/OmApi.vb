@@ -1,5 +1,5 @@
 ' Stands in for OmApiNet.OmApi, the .NET API of the AX3 USB accelerometer that 003's AX3.vb calls: one AX3 whose
-' state (plugged in, id, session id, lock code, clock, recording start and stop, rate, battery, firmware) persists in a
+' state (plugged in, id, session id, lock code, clock, recording start and stop, rate, battery, memory health, firmware) persists in a
 ' key=value file, setting OMAPI_STATE (environment variable first, then appSettings; default ax3.state in the working
 ' directory). Samples (x, y, z in 1/256 g) and block temperatures are made from that state. Writing Plugged=0 or 1 into
 ' the file unplugs or plugs the device: the stand-in watches the file and calls the device callback.
@@ -55,7 +55,7 @@ Public Class OmApi
     Private Shared Function Load() As Dictionary(Of String, String)
         Dim st As New Dictionary(Of String, String) From {
             {"Plugged", "1"}, {"Id", "12345"}, {"SessionId", "0"}, {"LockCode", "0"}, {"Firmware", "45"}, {"Hardware", "17"},
-            {"BatteryLevel", "85"}, {"BatteryHealth", "120"}, {"ClockOffsetSeconds", "0"}, {"Rate", "25"}, {"Range", "8"},
+            {"BatteryLevel", "85"}, {"BatteryHealth", "120"}, {"MemoryHealth", "200"}, {"ClockOffsetSeconds", "0"}, {"Rate", "25"}, {"Range", "8"},
             {"RecordingFrom", Now.AddMinutes(-30).ToString("s", Inv)}, {"DelayStart", "0"}, {"DelayStop", NEVER.ToString()},
             {"Pauses", ""}, {"Motion", "0.2,1,0.5,0,1.5"}, {"Metadata", ""}, {"Led", "OM_LED_OFF"}}
         Dim p = StatePath()
@@ -222,7 +222,7 @@ Public Class OmApi
         Return Dev(id, False, Function(st) If(DeviceNow(st).Year < 2000, 2, 0))
     End Function
     Public Shared Function OmGetMemoryHealth(ByVal id As Integer) As Integer
-        Return Dev(id, False, Function(st) 200)
+        Return Dev(id, False, Function(st) CInt(st("MemoryHealth")))
     End Function
     Public Shared Function OmCancelDownload(ByVal id As Integer) As Integer
         Return Dev(id, False, Function(st) OM_OK)
