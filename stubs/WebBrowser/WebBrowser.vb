@@ -74,13 +74,24 @@ Namespace AxSHDocVw
             End Using
         End Sub
 
+        ' Each line is wrapped to the printable width: the longest head that fits, cut after its last blank
+        ' where it has one, is printed and the rest goes on the next line (or page). Mono's print surface
+        ' takes every coordinate as points (1/72 in), whatever PageUnit, and the margins come in 1/100 in.
         Private Sub PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
-            Dim y As Single = e.MarginBounds.Top
+            Dim m As RectangleF = e.MarginBounds
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then m = New RectangleF(m.X * 0.72F, m.Y * 0.72F, m.Width * 0.72F, m.Height * 0.72F)
+            Dim y As Single = m.Top
             Dim h As Single = page.Font.GetHeight(e.Graphics)
-            Do While printLine < printLines.Length AndAlso y + h <= e.MarginBounds.Bottom
-                e.Graphics.DrawString(printLines(printLine), page.Font, Brushes.Black, e.MarginBounds.Left, y)
+            Do While printLine < printLines.Length AndAlso y + h <= m.Bottom
+                Dim text = printLines(printLine), n = text.Length
+                Do While n > 1 AndAlso e.Graphics.MeasureString(text.Substring(0, n), page.Font).Width > m.Width
+                    n -= 1
+                Loop
+                If n < text.Length AndAlso text.LastIndexOfAny({" "c, vbTab(0)}, n - 1) > 0 Then n = text.LastIndexOfAny({" "c, vbTab(0)}, n - 1) + 1
+                e.Graphics.DrawString(text.Substring(0, n), page.Font, Brushes.Black, m.Left, y)
                 y += h
-                printLine += 1
+                printLines(printLine) = text.Substring(n)
+                If printLines(printLine).Length = 0 Then printLine += 1
             Loop
             e.HasMorePages = printLine < printLines.Length
         End Sub
