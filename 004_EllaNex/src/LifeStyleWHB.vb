@@ -31,7 +31,11 @@ Public Class LifeStyleWHB
             whb.nID = WHBid
             Common.WHBArray(idx) = whb
         Else
-            If Array.TrueForAll(days, Function(c) Not c.Checked) Then
+            Dim bChecked As Boolean = False
+            For nDay As Integer = 0 To 6
+                If days(nDay).Checked Then bChecked = True
+            Next
+            If Not bChecked Then
                 MsgBox("No Days selected.", MsgBoxStyle.OkOnly, "No Selection")
                 Exit Sub
             End If
@@ -66,8 +70,12 @@ Public Class LifeStyleWHB
     End Sub
 
     Private Function GetPeriod(ByVal chk As CheckBox, ByVal dtp As DateTimePicker, ByVal nud As NumericUpDown, ByRef nWindow As Integer) As Integer
-        nWindow = If(chk.Checked, CInt(nud.Value), 0)
-        Return If(chk.Checked, Common.getTime(dtp.Value), -1)
+        If chk.Checked Then
+            nWindow = CInt(nud.Value)
+            Return Common.getTime(dtp.Value)
+        End If
+        nWindow = 0
+        Return -1
     End Function
 
     ''' <summary>
@@ -76,7 +84,9 @@ Public Class LifeStyleWHB
     Private Function FindWHB(ByVal n As Integer, Optional ByVal bDay As Boolean = False) As Integer
         For i As Integer = 0 To Common.WHBArray.Count - 1
             Dim whb As Common.WHBEntry = CType(Common.WHBArray(i), Common.WHBEntry)
-            If Not whb.bDelete AndAlso If(bDay, whb.nDay, whb.nID) = n Then Return i
+            Dim nKey As Integer = whb.nID
+            If bDay Then nKey = whb.nDay
+            If Not whb.bDelete AndAlso nKey = n Then Return i
         Next
         Return -1
     End Function

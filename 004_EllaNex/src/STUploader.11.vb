@@ -569,8 +569,12 @@ Partial Public Class STUploader
 
     ' "<-" moves the selected available subjects to the assigned list, "->" moves them back.
     Private Sub btnAssignOfficerAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAssignOfficerAccept.Click, btnAssignOfficerDelete.Click
-        Dim src As ListView = If(sender Is btnAssignOfficerAccept, lstAssignSubjects, lstAssignments)
-        Dim dst As ListView = If(sender Is btnAssignOfficerAccept, lstAssignments, lstAssignSubjects)
+        Dim src As ListView = lstAssignments
+        Dim dst As ListView = lstAssignSubjects
+        If sender Is btnAssignOfficerAccept Then
+            src = lstAssignSubjects
+            dst = lstAssignments
+        End If
         For Each lvi As ListViewItem In New ArrayList(src.SelectedItems)
             src.Items.Remove(lvi)
             dst.Items.Add(lvi)

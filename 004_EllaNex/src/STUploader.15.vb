@@ -706,8 +706,16 @@ Partial Public Class STUploader
             ' Each row keeps its subject's DataRow in Tag for btnSelectSubject_Click.
             For Each dr As DataRow In dsData.Tables(0).Rows
                 Dim lvi As New ListViewItem(CStr(dr("Subject")).Trim)
-                lvi.SubItems.Add(If(IsDBNull(dr("LastName")), "", CStr(dr("LastName")).Trim))
-                lvi.SubItems.Add(If(IsDBNull(dr("FirstName")), "", CStr(dr("FirstName")).Trim))
+                If Not IsDBNull(dr("LastName")) Then
+                    lvi.SubItems.Add(CStr(dr("LastName")).Trim)
+                Else
+                    lvi.SubItems.Add("")
+                End If
+                If Not IsDBNull(dr("FirstName")) Then
+                    lvi.SubItems.Add(CStr(dr("FirstName")).Trim)
+                Else
+                    lvi.SubItems.Add("")
+                End If
                 lvi.SubItems.Add(Schedule(Math.Max(0, CInt(dr("nSchedule")))))
                 lvi.Tag = dr
                 lstAssignWatch.Items.Add(lvi)
@@ -733,7 +741,11 @@ Partial Public Class STUploader
             lblSubject.Text = CurrentSubject
             lblLastName.Text = CurrentLastName
             lblFirstName.Text = CurrentFirstname
-            lblDOB.Text = If(IsDBNull(dr("ddob")), "", Date.Parse(CStr(dr("ddob")), culture, Globalization.DateTimeStyles.NoCurrentDateDefault).ToString("MM/dd/yyyy"))
+            If IsDBNull(dr("ddob")) Then
+                lblDOB.Text = ""
+            Else
+                lblDOB.Text = Date.Parse(CStr(dr("ddob")), culture, Globalization.DateTimeStyles.NoCurrentDateDefault).ToString("MM/dd/yyyy")
+            End If
             lblClass.Text = JobClassification(CInt(dr("nJobClassification")))
             lblClass2.Text = Classification(CInt(dr("nClassification")))
             lblSchedule.Text = Schedule(CurrentSchedule)
@@ -768,9 +780,18 @@ Partial Public Class STUploader
         Try
             ReadWatch.SetWatchType(WatchType)
             ReadWatch.OpenReader(KV_COMPORT)
+            ' The prompts FromWatch shows for the same wait.
+            Dim prompt As String = "Place Watch on reader with the green dots aligned."
+            If WatchType = "AX3" Then
+                prompt = "Attach the AX3 watch to a USB cable."
+            ElseIf WatchType = "Spectrum" Then
+                prompt = "Place Spectrum watch in reader and check alignment."
+            ElseIf WatchType = "MotionLogger" Then
+                prompt = "Prepare MotionLogger for reading and check alignment."
+            End If
             While Not ReadWatch.ReadInfo(watchinfo)
                 If ReadWatch.bParseError Then Throw New Exception(ReadWatch.GetErrorMsg())
-                If ReadWatch.WaitForDeviceOrCancel(Me, If(WatchType = "AX3", "Attach the AX3 watch to a USB cable.", "Place " & WatchType & " on the reader and check alignment."), MsgBoxStyle.OkCancel, "No Watch") = MsgBoxResult.Cancel Then bUploading = False
+                If ReadWatch.WaitForDeviceOrCancel(Me, prompt, MsgBoxStyle.OkCancel, "No Watch") = MsgBoxResult.Cancel Then bUploading = False
                 Application.DoEvents()
                 If Not bUploading Then
                     tbAssignWatchProgress.Text = "Initialization Cancelled"
@@ -779,7 +800,13 @@ Partial Public Class STUploader
             End While
             lbAssignUnitID.Text = watchinfo.UnitID
             lblAssignBattery.Text = watchinfo.Battery
-            lblAssignLife.Text = If(WatchType = "AX3", Math.Max(0, watchinfo.BatteryLife) & " Cycles / " & watchinfo.BatteryPercent & "%", Math.Max(0, watchinfo.BatteryLife - If(WatchType = "ActiWatch", 30, 0)) & " Days ")
+            If WatchType = "AX3" Then
+                lblAssignLife.Text = Math.Max(0, watchinfo.BatteryLife) & " Cycles / " & watchinfo.BatteryPercent & "%"
+            ElseIf WatchType = "ActiWatch" Then
+                lblAssignLife.Text = Math.Max(0, watchinfo.BatteryLife - 30) & " Days "
+            Else
+                lblAssignLife.Text = Math.Max(0, watchinfo.BatteryLife) & " Days "
+            End If
             CurrentUnitID = watchinfo.UnitID
             CurrentFileStartDate = GetServerDate()
             tbAssignWatchProgress.Text = "Assigning Watch To Subject ..."
