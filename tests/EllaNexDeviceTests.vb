@@ -152,6 +152,47 @@ Public Class EllaNexDeviceTests
         Assert.StartsWith("F9820001 ", DockState("Subject"))
     End Sub
 
+    ''' <summary>Whether a frame is set to show (Visible also asks the main window, not shown here).</summary>
+    Private Shared Function Shows(ByVal c As Control) As Boolean
+        Return CBool(GetType(Control).GetField("is_visible", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(c))
+    End Function
+
+    ''' <summary>Cancel while Initialize waits for the watch: it stops, and the subject list is back.</summary>
+    <Fact>
+    Public Sub AssignWatch_CancelStopsInitialize()
+        Dim s = NewSubject()
+        File.WriteAllLines(fx.Dock, {"OnReader=0"})
+        answer = Function(d)
+                     If shown.Count > 1 Then Return "Cancel"
+                     Click(frm.btnInitCancel)
+                     Return Nothing
+                 End Function
+        Menu(frm.mnuAssignWatch)
+        Pick(frm.lstAssignWatch, s)
+        Click(frm.btnSelectSubject)
+        frm.dudWatchType.SelectedItem = "ActiWatch"
+        Click(frm.btnInitialize)
+        Assert.Equal({"No Watch: Place Watch on reader with the green dots aligned."}, shown)
+        Assert.Equal("Initialization Cancelled", frm.tbAssignWatchProgress.Text)
+        Assert.Equal({True, False}, {Shows(frm.gbAssignSubject), Shows(frm.gbInitializeWatch)})
+    End Sub
+
+    ''' <summary>A click on a column heading sorts the list by it (text from Z to A, as LstSort does), a second reverses it.</summary>
+    <Fact>
+    Public Sub ColumnClickSortsAndASecondReverses()
+        NewSubject() : NewSubject()
+        Menu(frm.mnuAssignWatch)
+        frm.lstAssignWatch.Handle.ToString() ' the list sorts once it has its window
+        Dim ids = Function() frm.lstAssignWatch.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToList()
+        Dim onColumnClick = GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+        onColumnClick.Invoke(frm.lstAssignWatch, {New ColumnClickEventArgs(0)})
+        Dim first = ids()
+        Assert.Equal(first.OrderByDescending(Function(i) i), first)
+        onColumnClick.Invoke(frm.lstAssignWatch, {New ColumnClickEventArgs(0)})
+        first.Reverse()
+        Assert.Equal(first, ids())
+    End Sub
+
     ''' <summary>An initialized ActiWatch recording for the given minutes, assigned to a new subject; returns the subject.</summary>
     Private Function AssignedWatch(ByVal serial As Integer, ByVal minutes As Integer, Optional ByVal batteryDays As Integer = 30) As String
         Dim s = NewSubject()
@@ -174,6 +215,18 @@ Public Class EllaNexDeviceTests
         Assert.True(frm.frmreporthtml.Visible)
         Assert.Contains("F9820002", Report())
         Assert.Equal(Now.ToString("dd/MM/yy", En), DockState("Start").Substring(0, 8))
+        Assert.False(bUploading)
+    End Sub
+
+    ''' <summary>Cancel as the download starts: the upload stops and the watch goes on recording.</summary>
+    <Fact>
+    Public Sub UploadFromActiWatch_Cancel()
+        AssignedWatch(20010, 4300)
+        Dim start = DockState("Start")
+        AddHandler frm.lblUploadWatchProgress.TextChanged, Sub() If frm.lblUploadWatchProgress.Text = "Reading Watch ..." Then Click(frm.btnUploadCancel)
+        Menu(frm.mnuFromActiWatch)
+        Assert.Equal({"Upload Cancelled: Upload cancelled by user."}, shown)
+        Assert.Equal(start, DockState("Start"))
         Assert.False(bUploading)
     End Sub
 

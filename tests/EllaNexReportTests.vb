@@ -206,6 +206,24 @@ Public Class EllaNexReportTests
     End Sub
 
     <Fact>
+    Public Sub CreateCOC_FindsTheSubjectBySubjectID()
+        Dim s = NewSubject("Byid"), found = False
+        Answer(Sub(d)
+                   Dim p = CType(d, PrintCOC)
+                   p.rbSubject.Checked = True
+                   Answer(Sub(q)
+                              CType(q, Search).tbLastName.Text = s
+                              Click(CType(q, Search).cmdSearch)
+                          End Sub)
+                   Click(p.btnSearch)
+                   found = Row(p.lvCOC, s) IsNot Nothing
+                   Click(p.btnDone)
+               End Sub)
+        f.mnuCreateCOC.PerformClick()
+        Assert.True(found)
+    End Sub
+
+    <Fact>
     Public Sub ReprintCOC_FetchesTheFormByControlID()
         Dim n = 0, s = NewSubject("Reprint", n)
         Services.CreateCOC(KV_USER, KV_PWD, n, "Reprint, Ray", "O", Nothing, Nothing)

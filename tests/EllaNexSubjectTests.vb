@@ -433,7 +433,6 @@ Public Class EllaNexSubjectTests
         Assert.Empty(Seen)
         Assert.Equal({"OA2"}, ids(f.lstAssignments))
         Assert.Equal({b}, Table("OfficerSubject").Where(Function(r) CInt(r!nOfficerID) = o).Select(Function(r) CInt(r!nSubjectID)))
-        Assert.Equal({"OA2"}, ids(f.lstAssignments))
         f.btnAssignOfficerCancel.PerformClick()
         Assert.True(f.gbSelectOfficer.Visible)
         f.btnOfficerDone.PerformClick()

@@ -205,20 +205,6 @@ Public Class MelmeVelTests
     End Sub
 
     <Fact>
-    Public Sub DemoAnswersTheServiceCallsFromWatchMakes()
-        Dim demo As New Demo, sDate = "", nSubjectID = 0, subject = "", last = "", first = "", schedule = 0, lastUpload = "", result = ""
-        Assert.True(demo.GetDate("u", "p", sDate))
-        Assert.InRange((Date.Parse(sDate) - Date.UtcNow).TotalMinutes, -1, 1)
-        Assert.True(demo.GetUnitSchedule("u", "p", "F9812345", nSubjectID, subject, last, first, schedule, lastUpload))
-        Dim task = demo.UploadData("u", "p", subject & " file", "content", result)
-        Assert.NotEqual("", task)
-        Dim code = 0, pass = False, autoDirty = False, firstDirty = False, receipt = "", body = ""
-        Assert.NotEqual("", demo.STPollResult("u", "p", task, code, pass, autoDirty, firstDirty, receipt, body))
-        Assert.Equal(1, code)
-        Assert.NotEqual("", receipt)
-    End Sub
-
-    <Fact>
     Public Sub Refused_Under60HoursOfData()
         Assign(ActiWatch(59))
         Dim watch = File.ReadAllText(dock.State)

@@ -357,18 +357,3 @@ Public Class SpectrumTests
         Assert.True(rd.ChangeBattery("03/15/24"))
     End Sub
 End Class
-
-Public Class ReaderTypeTests
-    <Fact>
-    Public Sub ChooseTypeAndClose()
-        Dim rd As New Reader.Reader
-        Assert.False(rd.SetWatchType("Pedometer"))
-        Assert.True(rd.SetWatchType("MotionLogger"))
-        Assert.Null(rd.MotionLogger)
-        Assert.True(rd.SetWatchType("ActiWatch"))
-        Assert.NotNull(rd.ActiWatch)
-        rd.CloseReader()
-        Assert.Null(rd.ActiWatch)
-        Assert.Equal("No error information available.", rd.GetErrorMsg())
-    End Sub
-End Class

@@ -24,7 +24,9 @@ Public Class WaitDialogTests
             Dim box As New ThreadedCenteredMessageBox.ThreadedCenteredMessageBox(owner)
             Dim result = box.ShowMessageBox("Attach the watch", MsgBoxStyle.OkCancel, "No Watch", ready)
             Assert.Equal(MsgBoxResult.Ok, result)
-            Assert.True(calls >= 3)
+            ' Once ready the check is not called again, however long events go on.
+            For i = 1 To 50 : Application.DoEvents() : Threading.Thread.Sleep(20) : Next
+            Assert.Equal(3, calls)
             Dim ownerCentre As New Drawing.Point(owner.Left + owner.Width \ 2, owner.Top + owner.Height \ 2)
             Assert.InRange(centre.X, ownerCentre.X - 20, ownerCentre.X + 20)
             Assert.InRange(centre.Y, ownerCentre.Y - 40, ownerCentre.Y + 40)
