@@ -183,7 +183,9 @@ Public Class Medications
     '' Add/Modify button has been clicked
     Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Dim med As New Meds
-        med.txtMedName = CStr(cbAllMeds.GetItemText(cbAllMeds.SelectedItem)).Trim
+        If cbAllMeds.SelectedItem IsNot Nothing Then
+            med.txtMedName = CStr(cbAllMeds.GetItemText(cbAllMeds.SelectedItem)).Trim
+        End If
         If med.txtMedName = "" Then
             MsgBox("No Medication selected.", MsgBoxStyle.OkOnly, "Medication Error")
             Exit Sub
