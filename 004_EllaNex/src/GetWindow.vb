@@ -15,7 +15,6 @@ Public Class GetWindow
 
     Private Sub btnSelect_Click(ByVal sender As System.Object, _
     ByVal e As System.EventArgs) Handles btnSelect.Click
-        Me.DialogResult = DialogResult.OK
         Dim nWindow As Integer
         Try
             Application.DoEvents()
@@ -39,6 +38,7 @@ Public Class GetWindow
          & " hours " & Me.nupMinutes.Text & " minutes." & Chr(13) & Chr(10) _
          & "It will take effect after then next upload.", _
          MsgBoxStyle.OKOnly, "Updated")
+        Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub
 
