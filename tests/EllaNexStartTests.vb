@@ -100,20 +100,31 @@ Public Class EllaNexStartTests
 
     <Fact>
     Public Sub FirstStartAsksSecurityPasswordAndUser_NextStartAsksAccessOnly()
+        Dim stillAsking As Boolean
         Dim seen = Start(Sub(f)
                              If TypeOf f Is Security Then
-                                 Dim s = CType(f, Security)
-                                 s.tbNewPwd.Text = Password
-                                 s.tbConfirmPwd.Text = Password
-                                 s.cmdOK.PerformClick()
+                                 ' Cancel with no password set keeps the dialog asking.
+                                 Dim s = CType(f, Security), later As New Timer With {.Interval = 500}
+                                 AddHandler later.Tick, Sub()
+                                                            later.Stop()
+                                                            stillAsking = s.Visible
+                                                            s.tbNewPwd.Text = Password
+                                                            s.tbConfirmPwd.Text = Password
+                                                            s.cmdOK.PerformClick()
+                                                        End Sub
+                                 s.BeginInvoke(Sub() s.cmdCancel.PerformClick())
+                                 later.Start()
                              ElseIf TypeOf f Is User Then
                                  Dim u = CType(f, User)
                                  u.tbUser.Text = "admin@example.com"
                                  u.tbPwd.Text = "secret1"
                                  u.cmdOK.PerformClick()
+                             Else
+                                 f.Close()
                              End If
                          End Sub)
-        Assert.Equal({"Security", "User"}, seen)
+        Assert.True(stillAsking)
+        Assert.Equal({"Security", "MsgBox You must select a Security Password", "User"}, seen)
         Assert.Equal(Common.Hash(Password).ToString(), RegistryValue("Access").ToString())
         Assert.Equal("admin@example.com", RegistryValue("User"))
         Assert.Equal("secret1", RegistryValue("Pwd"))

@@ -10,6 +10,9 @@ Partial Public Class Security
 
         'This call is required by the Windows Form Designer.
         InitializeComponent()
+        ' Cancel closes only through cmdCancel_Click; the designer's Cancel result would close
+        ' the dialog before that handler runs.
+        cmdCancel.DialogResult = DialogResult.None
 
     End Sub
 
