@@ -466,6 +466,7 @@ Partial Public Class STUploader
                 AddSchedule.SelectedIndex = 0
                 WHBArray.Clear()
                 FRArray.Clear()
+                CurrentSubjectID = CInt(subjects.Tables(0).Rows(cmAddPPBindingManager.Position)("nSubjectID"))
             Case 2
                 tbModSubject.DataBindings.Clear()
                 tbModFirstName.DataBindings.Clear()
@@ -520,6 +521,7 @@ Partial Public Class STUploader
                 End If
                 WHBArray.Clear()
                 FRArray.Clear()
+                CurrentSubjectID = CInt(subjects.Tables(0).Rows(cmModBindingManager.Position)("nSubjectID"))
         End Select
 
     End Sub
