@@ -186,7 +186,7 @@ Public Class AddSubject
             For Each mem In CurrentEmail
                 strEmail = strEmail & mem.Trim & ";"
             Next
-            strEmail.TrimEnd(frmParent.delim)
+            strEmail = strEmail.TrimEnd(frmParent.delim)
 
             If strEmail.Length = 0 And Not (frmParent.mnuNoEmail.Checked) Then
                 frmParent.chkAddDefaultEmail.Checked = True

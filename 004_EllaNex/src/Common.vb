@@ -285,8 +285,7 @@ Module Common
     End Sub
 
     ''' <summary>
-    ''' Each address is followed by ";". GetEmail skips empty pieces, so a trailing ";" adds no
-    ''' entry when the string is split again.
+    ''' The addresses are joined with ";" between them, so two addresses give "a;b".
     ''' </summary>
     Function CreateEmailList(ByVal emaillist As ArrayList) As String
         Dim s As String = ""
@@ -300,7 +299,7 @@ Module Common
             s = s & listemail.Trim & ";"
         Next
 
-        s.TrimEnd(d)
+        s = s.TrimEnd(d)
         Return s
 
     End Function
