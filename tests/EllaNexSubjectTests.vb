@@ -192,6 +192,28 @@ Public Class EllaNexSubjectTests
     End Sub
 
     <Fact>
+    Public Sub Options_STHomeWindow_RefusesZeroAndStaysOpen()
+        Dim stayed As Boolean
+        Answer(Sub(d)
+                   Dim w = CType(d, GetWindow), later As New Timer With {.Interval = 500}
+                   AddHandler later.Tick, Sub()
+                                              later.Stop()
+                                              stayed = w.Visible
+                                              w.nupHours.Value = 1
+                                              w.btnSelect.PerformClick()
+                                          End Sub
+                   w.nupHours.Value = 0
+                   w.nupMinutes.Value = 0
+                   w.btnSelect.PerformClick()
+                   later.Start()
+               End Sub)
+        f.mnuSTHomeWindow.PerformClick()
+        Assert.True(stayed)
+        Assert.Equal({"Set STHome Upload Window", "Error", "Updated"}, Seen)
+        Assert.Equal(60, CInt(Table("Account")(0)!nWindowMinutes))
+    End Sub
+
+    <Fact>
     Public Sub Options_MobileBreathOptions_AreStoredForTheCustomer()
         Answer(Sub(d)
                    Dim mb = CType(d, MBOptions)
@@ -279,6 +301,33 @@ Public Class EllaNexSubjectTests
         Assert.Equal(2, CInt(r!nSTKiosk))
         Assert.NotEqual(0, CInt(Table("Options").Single(Function(x) CInt(x!nTypeID) = 2 AndAlso CInt(x!nID) = id)!n2hr))
         Assert.False(bSTKiosk)
+    End Sub
+
+    <Fact>
+    Public Sub Subjects_AddNew_MedicationsRefusesAnEmptyChoice()
+        f.mnuAddNewSubject.PerformClick()
+        Answer(Press(Of IntakeWorksheet)(Function(x) x.btnCancel, Sub(x)
+                                                                       x.rbMedsPainY.Checked = True
+                                                                       x.btnMedications.PerformClick()
+                                                                   End Sub),
+               Press(Of Medications)(Function(m) m.btnDone, Sub(m) m.btnAdd.PerformClick()))
+        f.btnNewIntake.PerformClick()
+        Assert.Equal({"IntakeWorksheet", "Medications", "Medication Error"}, Seen)
+    End Sub
+
+    <Fact>
+    Public Sub Subjects_Kiosk_ShowsTheStoredSettingOfTheFirstRecord()
+        Services.UpdateSTKiosk(KV_USER, KV_PWD, NewSubject("KF1", "Kfirst"), 3)
+        Dim shown As New List(Of Boolean)
+        Dim look = Press(Of STKiosk)(Function(k) k.btnCancel, Sub(k) shown.AddRange({k.chkWatch.Checked, k.chkBA.Checked}))
+        Answer(SearchFor("Kfirst"), look)
+        f.mnuSearchSubject.PerformClick()
+        f.btnModKiosk.PerformClick()
+        Answer(look)
+        f.mnuAddPPSubject.PerformClick()
+        Assert.Equal("PP1001", f.lblAddPPSubject.Text)
+        f.btnPPKiosk.PerformClick()
+        Assert.Equal({True, True, False, False}, shown)
     End Sub
 
     <Fact>
