@@ -238,6 +238,25 @@ Public Class EllaNexDeviceTests
         Assert.Equal({s, "F9820007", "F9820007"}, File.ReadAllLines(wup).Where(Function(l, i) i = 0 Or i = 4 Or i = 5))
     End Sub
 
+    ''' <summary>A watch of a subject not yet in the program: the upload adds the subject with its e-mails.</summary>
+    <Fact>
+    Public Sub UploadFromANewSubjectsWatch_AddsTheSubject()
+        Watch(20010, 4300, subject:="NEW10")
+        answer = Function(d)
+                     If Not d.StartsWith("AddSubject:") Then Return Nothing
+                     Dim a = Application.OpenForms.OfType(Of AddSubject).Single()
+                     a.tbAddFirstName.Text = "Nia" : a.tbAddLastName.Text = "Kerr" : a.tbAddDOB.Text = "05/06/1985"
+                     For Each m In {"nia@example.com", "kerr@example.com"}
+                         a.tbAddInputEmail.Text = m : a.btnAddAddEmail.PerformClick()
+                     Next
+                     Return "Add Subject"
+                 End Function
+        Menu(frm.mnuFromActiWatch)
+        Dim n = 0, email = ""
+        Services.IsSubject(KV_USER, KV_PWD, "NEW10", n, "", "", "", email, False, 0, 0, 0, "")
+        Assert.Equal("nia@example.com;kerr@example.com", email)
+    End Sub
+
     ''' <summary>Manual uploading writes the watch's data to a .wup file; Upload from File sends it and deletes it.</summary>
     <Fact>
     Public Sub UploadFromWupFile()
