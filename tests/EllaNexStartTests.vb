@@ -104,16 +104,14 @@ Public Class EllaNexStartTests
         Dim seen = Start(Sub(f)
                              If TypeOf f Is Security Then
                                  ' Cancel with no password set keeps the dialog asking.
-                                 Dim s = CType(f, Security), later As New Timer With {.Interval = 500}
-                                 AddHandler later.Tick, Sub()
-                                                            later.Stop()
-                                                            stillAsking = s.Visible
-                                                            s.tbNewPwd.Text = Password
-                                                            s.tbConfirmPwd.Text = Password
-                                                            s.cmdOK.PerformClick()
-                                                        End Sub
+                                 Dim s = CType(f, Security)
+                                 Later(500, Sub()
+                                                stillAsking = s.Visible
+                                                s.tbNewPwd.Text = Password
+                                                s.tbConfirmPwd.Text = Password
+                                                s.cmdOK.PerformClick()
+                                            End Sub)
                                  s.BeginInvoke(Sub() s.cmdCancel.PerformClick())
-                                 later.Start()
                              ElseIf TypeOf f Is User Then
                                  Dim u = CType(f, User)
                                  u.tbUser.Text = "admin@example.com"

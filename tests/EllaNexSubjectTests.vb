@@ -185,17 +185,15 @@ Public Class EllaNexSubjectTests
     Public Sub Options_STHomeWindow_RefusesZeroAndStaysOpen()
         Dim stayed As Boolean
         Answer(Sub(d)
-                   Dim w = CType(d, GetWindow), later As New Timer With {.Interval = 500}
-                   AddHandler later.Tick, Sub()
-                                              later.Stop()
-                                              stayed = w.Visible
-                                              w.nupHours.Value = 1
-                                              w.btnSelect.PerformClick()
-                                          End Sub
+                   Dim w = CType(d, GetWindow)
+                   Later(500, Sub()
+                                  stayed = w.Visible
+                                  w.nupHours.Value = 1
+                                  w.btnSelect.PerformClick()
+                              End Sub)
                    w.nupHours.Value = 0
                    w.nupMinutes.Value = 0
                    w.btnSelect.PerformClick()
-                   later.Start()
                End Sub)
         f.mnuSTHomeWindow.PerformClick()
         Assert.True(stayed)

@@ -10,6 +10,16 @@ Public Module TestForms
         End If
     End Sub
 
+    ''' <summary>Runs a once, ms milliseconds from now, from the UI thread's message loop (a modal dialog's included).</summary>
+    Public Sub Later(ByVal ms As Integer, ByVal a As Action)
+        Dim t As New Timer With {.Interval = ms}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               a()
+                           End Sub
+        t.Start()
+    End Sub
+
     ''' <summary>Every control inside c, at any depth.</summary>
     Public Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))

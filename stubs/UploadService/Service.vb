@@ -155,17 +155,22 @@ Public Class UploadService
         Return Rows("Options").FirstOrDefault(Function(r) CInt(r!nID) = nID AndAlso CInt(r!nTypeID) = nTypeID)
     End Function
 
-    ' Not set: n2hr 0, nBACEmail 16, nMissedEmail 4; the customer level has no level above it, so nothing is chosen there.
+    ' A level with no row yet: n2hr 0; "Not set" (nBACEmail 16, nMissedEmail 4) below the customer level, which has no
+    ' level above it, so nothing is chosen there.
+    Private Shared Function Unset(col As String, nTypeID As Integer) As Integer
+        Return If(col = "n2hr" OrElse nTypeID = 0, 0, If(col = "nBACEmail", 16, 4))
+    End Function
+
     Private Shared Function GetOpt(email As String, pwd As String, nID As Integer, nTypeID As Integer, col As String, ByRef value As Integer) As Boolean
         If Not Ok(email, pwd) Then Return False
         Dim r = Opt(nID, nTypeID)
-        value = If(r IsNot Nothing, CInt(r(col)), If(col = "n2hr" OrElse nTypeID = 0, 0, If(col = "nBACEmail", 16, 4)))
+        value = If(r IsNot Nothing, CInt(r(col)), Unset(col, nTypeID))
         Return True
     End Function
 
     Private Shared Function SetOpt(email As String, pwd As String, nID As Integer, nTypeID As Integer, col As String, value As Integer) As Boolean
         If Not Ok(email, pwd) Then Return False
-        Dim r = If(Opt(nID, nTypeID), Add("Options", "nID", nID, "nTypeID", nTypeID, "nBACEmail", If(nTypeID = 0, 0, 16), "nMissedEmail", If(nTypeID = 0, 0, 4)))
+        Dim r = If(Opt(nID, nTypeID), Add("Options", "nID", nID, "nTypeID", nTypeID, "nBACEmail", Unset("nBACEmail", nTypeID), "nMissedEmail", Unset("nMissedEmail", nTypeID)))
         r(col) = value
         Return Done()
     End Function

@@ -87,7 +87,10 @@ Namespace AxSHDocVw
                 Do While n > 1 AndAlso e.Graphics.MeasureString(text.Substring(0, n), page.Font).Width > m.Width
                     n -= 1
                 Loop
-                If n < text.Length AndAlso text.LastIndexOfAny({" "c, vbTab(0)}, n - 1) > 0 Then n = text.LastIndexOfAny({" "c, vbTab(0)}, n - 1) + 1
+                If n < text.Length Then
+                    Dim blank = text.LastIndexOfAny({" "c, vbTab(0)}, n - 1)
+                    If blank > 0 Then n = blank + 1
+                End If
                 e.Graphics.DrawString(text.Substring(0, n), page.Font, Brushes.Black, m.Left, y)
                 y += h
                 printLines(printLine) = text.Substring(n)
