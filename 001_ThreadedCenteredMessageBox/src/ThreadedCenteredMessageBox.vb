@@ -35,8 +35,12 @@ Public Class ThreadedCenteredMessageBox
         ' Stays Ok unless the Cancel button ran.
         frm.Result = MsgBoxResult.Ok
         ' Blocks until the dialog closes; the owner is what CenterParent centres on.
-        frm.ShowDialog(Me.mOwner)
-        Return frm.Result
+        Try
+            frm.ShowDialog(Me.mOwner)
+            Return frm.Result
+        Finally
+            frm.Dispose()
+        End Try
     End Function
 
     Public Function ShowMessageBox(ByRef prompt As String, ByVal style As MsgBoxStyle, ByRef title As String, ByVal ready As frmWaitWatch.ReadyCheck) As MsgBoxResult
