@@ -59,6 +59,7 @@ Public Class frmWaitWatch
 
     Private Sub frmWaitWatch_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Me.Cursor = Me.lastCursor
+        Me.tmrPoll.Enabled = False
     End Sub
 
     Private Sub frmWaitWatch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
