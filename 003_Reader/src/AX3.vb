@@ -255,6 +255,8 @@ Public Class AX3
                     ' hand them out.
                     Exit Try
                 End If
+            Else
+                nErrCount += 1
             End If
         Catch ex As Exception
             nErrCount += 1
