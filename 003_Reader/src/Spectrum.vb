@@ -141,6 +141,9 @@ Partial Public Class Spectrum
 
         ' ReadInfo takes and releases bInProcess itself, so it must run before the flag is set
         ' here.
+        If bInProcess Then
+            Return False
+        End If
         If Not ReadInfo(WatchInfo) Then
             bInProcess = False
             Return False
