@@ -23,7 +23,10 @@ Public Class Access
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+        ' End stops the process here, as in STUploader_Load, so its start goes no further.
+        Application.Exit()
         Me.Close()
+        End
     End Sub
 
     Private Sub Access_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
