@@ -140,14 +140,16 @@ Module Common
             objRegKey = CurrentUser.OpenSubKey("Software\Talrotia", True)
             If objRegKey Is Nothing Then  'Need to add to current user
                 objRegKey = CurrentUser.OpenSubKey("SOFTWARE", True)
-                objRegKey.CreateSubKey("Talrotia")
+                objRegKey.CreateSubKey("Talrotia").Close()
+                objRegKey.Close()
                 objRegKey = CurrentUser.OpenSubKey("Software\Talrotia", True)
             End If
         Else
             objRegKey = LocalMachine.OpenSubKey("Software\Talrotia", True)
             If objRegKey Is Nothing Then  'Need to add to LocalMachine
                 objRegKey = LocalMachine.OpenSubKey("SOFTWARE", True)
-                objRegKey.CreateSubKey("Talrotia")
+                objRegKey.CreateSubKey("Talrotia").Close()
+                objRegKey.Close()
                 objRegKey = LocalMachine.OpenSubKey("Software\Talrotia", True)
             End If
         End If
