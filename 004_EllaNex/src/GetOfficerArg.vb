@@ -53,6 +53,10 @@ Public Class GetOfficerArg
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
         ' The combo index maps to a table row because the table is its data source in the same
         ' order.
+        If cbOfficers.SelectedIndex < 0 Then
+            MsgBox("Please select an officer from the list.", , "Select Officer")
+            Exit Sub
+        End If
         nOfficerID = CInt(dsOfficers.Tables(0).Rows(cbOfficers.SelectedIndex).Item("nofficerID"))
         DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
