@@ -42,6 +42,7 @@ Public Class GetSubjectArg
                 MsgBox("There are no existing PassPoint subjects.", MsgBoxStyle.OkOnly, "No TalroTia Subjects")
                 Me.DialogResult = DialogResult.Cancel
                 Me.Close()
+                Exit Sub
             End If
             lstSubjects.Items.Clear()
             lstSubjects.Columns.Clear()
@@ -109,7 +110,7 @@ Public Class GetSubjectArg
         Me.Close()
     End Sub
 
-    Dim mIntSelectedCol As Integer = 0
+    Dim mIntSelectedCol As Integer = -1
     Dim mAltSort As Boolean = False
     Private Sub LstSubjects_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) _
     Handles lstSubjects.ColumnClick
