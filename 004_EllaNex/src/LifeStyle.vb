@@ -259,8 +259,14 @@ Public Class LifeStyle
             Me.Close()
         End Try
 
-        ' The first entry added after loading gets id -1.
+        ' The first entry added after loading gets an id below every id already held.
         NewID = 0
+        For Each whb As WHBEntry In Common.WHBArray
+            If whb.nID < NewID Then NewID = whb.nID
+        Next
+        For Each fr As FREntry In Common.FRArray
+            If fr.nID < NewID Then NewID = fr.nID
+        Next
 
     End Sub
 
