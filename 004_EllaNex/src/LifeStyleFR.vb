@@ -1,11 +1,13 @@
 Public Class LifeStyleFR
     ''' <summary>
-    ''' Id of the entry to edit. New entries take this value and it is then decremented, so each
-    ''' entry added in one Accept gets a distinct id.
+    ''' Id of the entry to edit. New entries take this value and it then moves below every id in
+    ''' FRArray, so each entry added in one Accept gets a distinct id.
     ''' </summary>
     Public FRid As Integer = -1
     Dim fr As Common.FREntry
     Dim idx As Integer
+    Dim nAddStart As Integer
+    Dim nIDStart As Integer
 
     Private Sub LifeStyleFR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' A negative index means there is nothing to edit and the dialog starts empty.
@@ -62,7 +64,7 @@ Public Class LifeStyleFR
 
     ''' <summary>
     ''' Adds one entry per checked box. The old entry is marked deleted only after every box has
-    ''' been added, so it still counts in the overlap checks until then.
+    ''' been added, and CheckFR leaves it out of the overlap checks by its position.
     ''' </summary>
     Private Sub btnAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAccept.Click
         ' Must have at least one box checked
@@ -79,8 +81,10 @@ Public Class LifeStyleFR
         End If
 
         ' add in the new Days selected
+        nAddStart = Common.FRArray.Count
+        nIDStart = FRid
         If chkSunRT.Checked Then
-            ' A failed day stops the loop. Entries added for earlier boxes stay in FRArray.
+            ' A failed day stops the loop and removes the entries added for earlier boxes.
             If Not setFR(Nothing, 0, 1) Then Exit Sub
         End If
         If chkMonRT.Checked Then
@@ -270,6 +274,7 @@ Public Class LifeStyleFR
             If dtpRTStart.Value >= dtpRTEnd.Value Then
                 MsgBox("Start time must be less than End time for Random Testing.", _
                 MsgBoxStyle.OkOnly, "Time Error")
+                RemoveAdded()
                 Return False
             End If
             fr.StartTime = Common.getTime(dtpRTStart.Value)
@@ -281,20 +286,36 @@ Public Class LifeStyleFR
             fr.EndTime = -1
             fr.Window = 30
         End If
-        ' CheckFR skips entries whose nID equals fr.nID. On edit that leaves out the entry being
-        ' replaced, and on later days it also leaves out entries just added.
+        ' CheckFR skips the entry at idx. On edit that leaves out the entry being replaced, and
+        ' entries just added are still checked.
         If Not CheckFR(fr) OrElse Not CheckWHB(fr) Then
             MsgBox("Times overlap or there are conflicts with other Schedules.", _
             MsgBoxStyle.OkOnly, "Conflict")
+            RemoveAdded()
             Return False
         End If
 
         ' add in the new FR
         fr.nID = FRid
-        FRid -= 1
+        FRid = NextFRid()
         fr.bNew = True
         Common.FRArray.Add(fr)
         Return True
+    End Function
+
+    Private Sub RemoveAdded()
+        While Common.FRArray.Count > nAddStart
+            Common.FRArray.RemoveAt(Common.FRArray.Count - 1)
+        End While
+        FRid = nIDStart
+    End Sub
+
+    Private Function NextFRid() As Integer
+        Dim nNext As Integer = Math.Min(FRid, 0) - 1
+        For Each w In Common.FRArray
+            nNext = Math.Min(nNext, CType(w, Common.FREntry).nID - 1)
+        Next
+        Return nNext
     End Function
 
     ''' <summary>
@@ -303,11 +324,13 @@ Public Class LifeStyleFR
     ''' </summary>
     Private Function CheckFR(ByVal fr As Common.FREntry) As Boolean
         Dim frT As Common.FREntry
+        Dim n As Integer = -1
 
         For Each w In Common.FRArray
             frT = CType(w, Common.FREntry)
+            n += 1
             With frT
-                If Not .bDelete And Not .nID = fr.nID Then
+                If Not .bDelete And Not n = idx Then
                     Dim nStartTime As Integer
                     Dim nEndTime As Integer
                     Dim nStartTest As Integer
