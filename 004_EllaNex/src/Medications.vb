@@ -239,7 +239,7 @@ Public Class Medications
         Try
             ' would be nice to just check the lists but who knows when the server has updated/added meds. Just ask for the name and handle
             ' the error return.
-            Dim index As Integer = cbAllMeds.FindString(strMed)
+            Dim index As Integer = cbAllMeds.FindStringExact(strMed)
             If index <> -1 Then
                 MsgBox("Medication already in list.", MsgBoxStyle.OkOnly, "Medication Exists")
                 ' The text is cleared first so the typed value does not stay over the chosen item.
@@ -259,7 +259,7 @@ Public Class Medications
             cbAllMeds.ValueMember = "nmedid"
 
             cbAllMeds.Text = ""
-            cbAllMeds.SelectedIndex = cbAllMeds.FindString(strMed)
+            cbAllMeds.SelectedIndex = cbAllMeds.FindStringExact(strMed)
             MsgBox("Medication Added", MsgBoxStyle.OkOnly, "New Medication")
         Catch ex As Exception
             MsgBox("Failure connecting to studyportal.example site." & vbNewLine & ex.Message, _
