@@ -148,20 +148,21 @@ Public Class Reports
     ' Returns true and a list of subjectIDs in a int array if at least subject is selected.
     Public Function GetSubject(ByRef nSubjectList() As Integer, _
                               ByVal bMulti As Boolean) As Boolean
-        Dim temp As New GetSubjectArg
+        Using temp As New GetSubjectArg
 
-        temp.bMulti = bMulti
+            temp.bMulti = bMulti
 
-        ' Any result other than Cancel counts as acceptance.
-        If temp.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Return False
+            ' Any result other than Cancel counts as acceptance.
+            If temp.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Return False
 
-        ' An empty selection yields a zero-length array through ReDim(-1).
-        ReDim nSubjectList(temp.nSubjectList.Length - 1)
-        For i As Integer = 0 To temp.nSubjectList.Length - 1
-            nSubjectList(i) = temp.nSubjectList(i)
-        Next
+            ' An empty selection yields a zero-length array through ReDim(-1).
+            ReDim nSubjectList(temp.nSubjectList.Length - 1)
+            For i As Integer = 0 To temp.nSubjectList.Length - 1
+                nSubjectList(i) = temp.nSubjectList(i)
+            Next
 
-        Return True
+            Return True
+        End Using
 
     End Function
 
@@ -169,54 +170,58 @@ Public Class Reports
     ' Returns false is user selected CANCEL
     ' Returns true and a specific date is selected.
     Private Function GetDate(ByRef dDate As DateTime) As Boolean
-        Dim temp As New GetDate
+        Using temp As New GetDate
 
-        If temp.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Return False
+            If temp.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Return False
 
-        dDate = temp.dDate
-        Return True
+            dDate = temp.dDate
+            Return True
+        End Using
 
     End Function
 
     Public Function GetSchedule(ByRef nSchedule As Integer) As Boolean
-        Dim temp As New GetSchedule
+        Using temp As New GetSchedule
 
-        If temp.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Return False
+            If temp.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Return False
 
-        nSchedule = temp.nSchedule
-        Return True
+            nSchedule = temp.nSchedule
+            Return True
+        End Using
 
 
     End Function
 
     Public Function GetDateRange(ByRef dDate1 As DateTime, ByRef dDate2 As DateTime) As Boolean
-        Dim temp As New GetDateRange
+        Using temp As New GetDateRange
 
-        If temp.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Return False
+            If temp.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Return False
 
-        dDate1 = temp.dDate1
-        dDate2 = temp.dDate2
-        Return True
+            dDate1 = temp.dDate1
+            dDate2 = temp.dDate2
+            Return True
+        End Using
 
     End Function
 
     Public Function GetOfficers(ByRef nOfficerID As Integer) As Boolean
-        Dim temp As New GetOfficerArg
+        Using temp As New GetOfficerArg
 
-        ' get all officers not just those connected to a subject
-        temp.bAll = True
+            ' get all officers not just those connected to a subject
+            temp.bAll = True
 
-        If temp.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Return False
+            If temp.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Return False
 
-        nOfficerID = temp.nOfficerID
+            nOfficerID = temp.nOfficerID
 
-        ' -1 from the dialog means no officers exist, and this is handled like a cancel.
-        If nOfficerID = -1 Then
-            MsgBox("No Officers defined", MsgBoxStyle.OkOnly, "Reports")
-            Return False
-        End If
+            ' -1 from the dialog means no officers exist, and this is handled like a cancel.
+            If nOfficerID = -1 Then
+                MsgBox("No Officers defined", MsgBoxStyle.OkOnly, "Reports")
+                Return False
+            End If
 
-        Return True
+            Return True
+        End Using
 
     End Function
 End Class
