@@ -38,6 +38,8 @@ Public Class STKiosk
         Catch ex As Exception
             MsgBox("Failure connecting to portal.example site." & vbNewLine & ex.Message, , "Connection Error")
             bSTKiosk = False
+            Me.DialogResult = Windows.Forms.DialogResult.Cancel
+            Me.Close()
             Exit Sub
         End Try
 
