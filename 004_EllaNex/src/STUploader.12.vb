@@ -435,15 +435,16 @@ Partial Public Class STUploader
                         audit_nCount += 1
                         audit_strPostfix = " " & audit_nCount.ToString
                     End While
-                    Dim audit_fs As FileStream = File.Create(audit_strDataFileName & audit_strPostfix & ".wup")
+                    Using audit_fs As FileStream = File.Create(audit_strDataFileName & audit_strPostfix & ".wup")
 
-                    ' '@' markers in sb become line breaks in the file.
-                    sb.Replace("@", vbCrLf)
+                        ' '@' markers in sb become line breaks in the file.
+                        sb.Replace("@", vbCrLf)
 
-                    ' ASCIIEncoding writes '?' for any character outside 7-bit ASCII.
-                    Dim audit_info As Byte() = audit_encoding.GetBytes(sb.ToString)
-                    audit_fs.Write(audit_info, 0, audit_info.Length)
-                    audit_fs.Close()
+                        ' ASCIIEncoding writes '?' for any character outside 7-bit ASCII.
+                        Dim audit_info As Byte() = audit_encoding.GetBytes(sb.ToString)
+                        audit_fs.Write(audit_info, 0, audit_info.Length)
+                        audit_fs.Close()
+                    End Using
                     MsgBox("File: " & audit_strDataFileName & audit_strPostfix & ".wup created." & vbCrLf & _
                     "Manual upload of file is required for analysis.", MsgBoxStyle.OkOnly, "File Created")
 
@@ -473,11 +474,12 @@ Partial Public Class STUploader
                     audit_nCount += 1
                     audit_strPostfix = " " & audit_nCount.ToString
                 End While
-                Dim audit_fs As FileStream = File.Create(audit_strDataFileName & audit_strPostfix & ".wup")
+                Using audit_fs As FileStream = File.Create(audit_strDataFileName & audit_strPostfix & ".wup")
 
-                Dim audit_info As Byte() = audit_encoding.GetBytes(sb.ToString)
-                audit_fs.Write(audit_info, 0, audit_info.Length)
-                audit_fs.Close()
+                    Dim audit_info As Byte() = audit_encoding.GetBytes(sb.ToString)
+                    audit_fs.Write(audit_info, 0, audit_info.Length)
+                    audit_fs.Close()
+                End Using
                 MsgBox("File: " & audit_strDataFileName & audit_strPostfix & ".wup created." & vbCrLf & _
                 "Manual upload of file is required for analysis.", MsgBoxStyle.OkOnly, "File Created")
 
