@@ -161,6 +161,7 @@ Partial Public Class STUploader
                 MsgBox("Upload cancelled by user.", , "Upload Cancelled")
                 bUploading = False
                 ClearFrames()
+                datafile.Close()
                 Exit Sub
             End If
 
@@ -482,6 +483,10 @@ Partial Public Class STUploader
             Loop
         Catch ex As Exception
             MsgBox("Error reading Watch configuration." & vbCrLf & "Watch must be reassigned." & vbCrLf & ex.Message, , "Error")
+            ReportOn(frmreporthtml)
+            ClearFrames()
+            bInProcess = False
+            Exit Sub
         End Try
         ReportOn(frmreporthtml)
 
