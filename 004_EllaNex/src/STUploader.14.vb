@@ -652,8 +652,8 @@ Partial Public Class STUploader
                     Else
                         Row.SubItems.Add("")
                     End If
-                    ' Unlike the assign list, nSchedule is used as an index here without clamping.
-                    Row.SubItems.Add(Schedule(CInt(p_drSTHome("nSchedule"))))
+                    ' As in the assign list, negative schedule codes are shown as entry 0.
+                    Row.SubItems.Add(Schedule(Math.Max(0, CInt(p_drSTHome("nSchedule")))))
                     Row.SubItems.Add(Time(CInt(p_drSTHome("ntime"))))
                     Row.SubItems.Add(Mode(CInt(p_drSTHome("nMode"))))
                     Row.SubItems.Add(CInt(p_drSTHome("nSubjectID")).ToString)
