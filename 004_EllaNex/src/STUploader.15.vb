@@ -279,9 +279,9 @@ Partial Public Class STUploader
             CurrentFileStartDate = GetServerDate()
 
             ' The format is two-digit month/day/year plus 12-hour time with an AM/PM marker. It
-            ' uses the current culture, so both the date separator and the marker follow the
+            ' uses the en-US culture, so the date separator and the marker do not depend on the
             ' machine's settings.
-            If Not Services.AssignWatch(KV_USER, KV_PWD, CurrentSubjectID, CurrentUnitID, CurrentFileStartDate.ToString("MM/dd/yy hh:mmtt")) Then
+            If Not Services.AssignWatch(KV_USER, KV_PWD, CurrentSubjectID, CurrentUnitID, CurrentFileStartDate.ToString("MM/dd/yy hh:mmtt", culture)) Then
                 tbRepairProgress.Text = "Repairing Assignment Failed"
                 Application.DoEvents()
                 MsgBox("Cannot assign Watch to subject." & vbCrLf & "Contact TalroTia Customer Service.", MsgBoxStyle.OkOnly, "Error")
@@ -599,6 +599,7 @@ Partial Public Class STUploader
         ' The menu check is flipped before the call, and the new state is what gets sent.
         mnuMBNoSched.Checked = Not mnuMBNoSched.Checked
         If Not Services.SetMBNoSched(KV_USER, KV_PWD, mnuMBNoSched.Checked) Then
+            mnuMBNoSched.Checked = Not mnuMBNoSched.Checked
             MsgBox("Failure Setting MobileBreath without scheduling option.", MsgBoxStyle.OkOnly, "Error")
             Exit Sub
         End If
