@@ -406,12 +406,12 @@ Partial Public Class STUploader
                     End If
                 End If
 
-                ' This runs after showemail, so the checkbox ends up following the no-email menu
-                ' rather than the flag read from the row.
-                CurrentDefaultEmail = Not mnuNoEmail.Checked
+                ' This runs after showemail, so the checkbox keeps the flag read from the row,
+                ' or the no-email fallback when that flag is null.
+                CurrentDefaultEmail = chkAddPPDefaultEmail.Checked
                 chkAddPPDefaultEmail.Checked = CurrentDefaultEmail
 
-                AddSchedule.SelectedIndex = 0
+                AddPPSchedule.SelectedIndex = 0
                 WHBArray.Clear()
                 FRArray.Clear()
                 CurrentSubjectID = subjects.Tables(0).Rows(cmAddPPBindingManager.Position)("nSubjectID")
@@ -433,7 +433,7 @@ Partial Public Class STUploader
                 chkModImage.Checked = subjects.Tables(0).Rows(cmModBindingManager.Position)("bImages")
                 chkModVoice.Checked = subjects.Tables(0).Rows(cmModBindingManager.Position)("bVoice")
 
-                CurrentDefaultEmail = Not mnuNoEmail.Checked
+                CurrentDefaultEmail = chkModDefaultEmail.Checked
                 chkModDefaultEmail.Checked = CurrentDefaultEmail
 
                 If IsDBNull(subjects.Tables(0).Rows(cmModBindingManager.Position)("nSchedule")) Then
@@ -557,6 +557,7 @@ Partial Public Class STUploader
                     If Not Char.IsLetter(letter) And Not Char.IsDigit(letter) Then
                         MsgBox("SubjectID can only contain letters and numbers", MsgBoxStyle.OkOnly, "Invalid SubjectID")
                         tbAddSubject.Text = ""
+                        Exit For
                     End If
                 Next
             Case 1  'Add from PrivateProfile
@@ -570,6 +571,7 @@ Partial Public Class STUploader
                         ' In modify mode a bad entry is replaced by the row's stored subject
                         ' rather than cleared.
                         tbModSubject.Text = CStr(subjects.Tables(0).Rows(cmModBindingManager.Position)("Subject")).Trim
+                        Exit For
                     End If
                 Next
         End Select
