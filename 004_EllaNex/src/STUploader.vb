@@ -429,5 +429,5 @@ Partial Public Class STUploader
     ''' changes what the call passes. The declaration is Private, so only code in this class can
     ''' open the help file through it.
     ''' </summary>
-    Private Declare Ansi Function HTMLHelp_BaseCall Lib "hhctrl.ocx" Alias "HtmlHelpA" (ByVal hWnd As Integer, ByVal lpHelpFile As String, ByVal wCommand As Long, ByVal dwData As Long) As Long
+    Private Declare Ansi Function HTMLHelp_BaseCall Lib "hhctrl.ocx" Alias "HtmlHelpA" (ByVal hWnd As IntPtr, ByVal lpHelpFile As String, ByVal wCommand As Integer, ByVal dwData As IntPtr) As Long
 End Class
