@@ -122,7 +122,7 @@ Public Class EllaNexStartTests
                              End If
                          End Sub)
         Assert.True(stillAsking)
-        Assert.Equal({"Security", "MsgBox You must select a Security Password", "User"}, seen)
+        Assert.Equal({"Security", "MsgBox Security Password", "User"}, seen)
         Assert.Equal(Common.Hash(Password).ToString(), RegistryValue("Access").ToString())
         Assert.Equal("admin@example.com", RegistryValue("User"))
         Assert.Equal("secret1", RegistryValue("Pwd"))

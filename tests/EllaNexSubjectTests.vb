@@ -163,7 +163,7 @@ Public Class EllaNexSubjectTests
                    Next
                End Sub)
         f.mnuSecurity.PerformClick()
-        Assert.Equal({"Enter A Security Password", "Security password must be between 6 and 20 characters"}, Seen)
+        Assert.Equal({"Enter A Security Password", "Security Error"}, Seen)
         Assert.Equal(Hash("abc123"), CLng(GetRegistryValue("Access", 0)))
     End Sub
 

@@ -33,7 +33,7 @@ Partial Public Class Security
         confirm = tbConfirmPwd.Text.Trim
         ' Inclusive range of 6 to 20 characters after trimming. Both boxes are cleared on failure.
         If pwd.Length < 6 Or pwd.Length > 20 Then
-            MsgBox("Security Error", MsgBoxStyle.OkOnly, "Security password must be between 6 and 20 characters")
+            MsgBox("Security password must be between 6 and 20 characters", MsgBoxStyle.OkOnly, "Security Error")
             tbNewPwd.Text = ""
             tbConfirmPwd.Text = ""
         ElseIf pwd = confirm Then
@@ -45,14 +45,14 @@ Partial Public Class Security
         Else
             tbNewPwd.Text = ""
             tbConfirmPwd.Text = ""
-            MsgBox("Security", MsgBoxStyle.OkOnly, "The same password must be entered in each box.")
+            MsgBox("The same password must be entered in each box.", MsgBoxStyle.OkOnly, "Security")
         End If
     End Sub
 
     Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
         ' With no password set, Cancel refuses to close, so one must be chosen.
         If KV_ACCESS = 0 Then
-            MsgBox("Security Password", MsgBoxStyle.OkOnly, "You must select a Security Password")
+            MsgBox("You must select a Security Password", MsgBoxStyle.OkOnly, "Security Password")
         Else
             Me.Close()
         End If
