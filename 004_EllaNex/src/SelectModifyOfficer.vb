@@ -83,15 +83,15 @@ Partial Public Class SelectModifyOfficer
 
 
                 ' Only the first table is read. Sub-item order must match the column headers
-                ' above. A failing CStr is caught below and closes the form.
+                ' above. A null field shows as an empty string; other failures are caught below and close the form.
                 For Each dRow In dsData.Tables(0).Rows
                     lstItem = New ListViewItem
-                    lstItem.Text = CStr(dRow("Lastname")).Trim
-                    lstItem.SubItems.Add(CStr(dRow("Firstname")).Trim)
-                    lstItem.SubItems.Add(CStr(dRow("POID")).Trim)
-                    lstItem.SubItems.Add(CStr(dRow("EmpID")).Trim)
-                    lstItem.SubItems.Add(CStr(dRow("Email")).Trim)
-                    lstItem.SubItems.Add(CStr(dRow("nofficerid")))
+                    lstItem.Text = dRow("Lastname").ToString().Trim
+                    lstItem.SubItems.Add(dRow("Firstname").ToString().Trim)
+                    lstItem.SubItems.Add(dRow("POID").ToString().Trim)
+                    lstItem.SubItems.Add(dRow("EmpID").ToString().Trim)
+                    lstItem.SubItems.Add(dRow("Email").ToString().Trim)
+                    lstItem.SubItems.Add(dRow("nofficerid").ToString())
                     lstOfficer.Items.Add(lstItem)
                 Next
                 lstItem = Nothing
