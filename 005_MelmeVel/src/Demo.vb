@@ -332,7 +332,7 @@ Public Class Demo
         newrow.Item(1) = 8
         newrow.Item(2) = 0
         newrow.Item(3) = 6
-        newrow.Item(4) = 5
+        newrow.Item(4) = 4
         newrow.Item(5) = 0
         newrow.Item(6) = 0
         ' The description text differs from the same row in GetPresets, so code that matches
@@ -691,7 +691,7 @@ Public Class Demo
         newrow.Item(1) = 0
         newrow.Item(2) = 0
         newrow.Item(3) = 6
-        newrow.Item(4) = 5
+        newrow.Item(4) = 4
         newrow.Item(5) = 0
         newrow.Item(6) = 0
         newrow.Item(7) = "Independence Day"
@@ -753,7 +753,7 @@ Public Class Demo
         sb.Append("<html><body>")
         sb.Append("<p>No Report Available.</p>")
 
-        sb.Append("</body><html>")
+        sb.Append("</body></html>")
         reportHTML = sb.ToString()
         Return True
     End Function
@@ -800,7 +800,7 @@ Public Class Demo
         newrow.Item(1) = 8
         newrow.Item(2) = 0
         newrow.Item(3) = 6
-        newrow.Item(4) = 5
+        newrow.Item(4) = 4
         newrow.Item(5) = 0
         newrow.Item(6) = 0
         newrow.Item(7) = ""
@@ -931,7 +931,7 @@ Public Class Demo
         sb.Append("<html><body>")
         sb.Append("<p>No Report Available.</p>")
 
-        sb.Append("</body><html>")
+        sb.Append("</body></html>")
         ReportHTML = sb.ToString()
         Return True
 
