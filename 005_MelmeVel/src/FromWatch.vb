@@ -21,7 +21,7 @@ Public Class FromWatch
     Public NowDate As Date
     ''' <summary>
     ''' Used for every parse of device and server dates so they do not depend on the machine's
-    ''' regional settings. Formatting with ToString still uses the current culture.
+    ''' regional settings. Formatting with ToString uses the current culture unless this one is passed.
     ''' </summary>
     Private culture As System.Globalization.CultureInfo = _
 New System.Globalization.CultureInfo("en-US")
@@ -120,11 +120,17 @@ New System.Globalization.CultureInfo("en-US")
         ' The report window's close box is hidden while the reader is in use and restored by
         ' ReportOn. Every exit path restores it.
         ReportOff(frmReportHTML)
-        ' Repeats until the watch header is read. A parse error leaves this sub as an exception
-        ' without closing the reader. Otherwise the user is prompted, and Cancel aborts.
+        ' Repeats until the watch header is read. A parse error closes the reader and leaves this
+        ' sub as an exception. Otherwise the user is prompted, and Cancel aborts.
         While Not ReadWatch.ReadInfo(watchinfo)
             If ReadWatch.bParseError Then
-                Throw New System.Exception(ReadWatch.GetErrorMsg)
+                Dim sParseMsg As String = ReadWatch.GetErrorMsg
+                ReportOn(frmReportHTML)
+                bUploading = False
+                ReadWatch.CloseReader()
+                ReadWatch = Nothing
+                Services = Nothing
+                Throw New System.Exception(sParseMsg)
             Else
 
                 Select Case Common.frmTray.WatchType
@@ -357,6 +363,7 @@ New System.Globalization.CultureInfo("en-US")
         ReportOff(frmReportHTML)
         If Not ReadWatch.ReadDataUnCompressed(watchinfo, Data, DataCount) Then
             If Common.frmTray.WatchType = "Spectrum" Then
+                ReportOn(frmReportHTML)
                 MsgBox("Error Reading Watch. Watch is no longer collecting data." & vbCrLf & _
                                ReadWatch.GetErrorMsg & vbCrLf & "Contact TalroTia Customer Service.", MsgBoxStyle.OkOnly, "Reading Watch")
                 bUploading = False
@@ -384,6 +391,7 @@ New System.Globalization.CultureInfo("en-US")
         ' it.
         If Not ReadWatch.ReadDataChannel(2, watchinfo, DataLife, DataLifeCount) Then
             If Common.frmTray.WatchType = "Spectrum" Then
+                ReportOn(frmReportHTML)
                 MsgBox("Error Reading Watch.  Watch is no longer collecting data." & vbCrLf & _
                                ReadWatch.GetErrorMsg & vbCrLf & "Contact TalroTia Customer Service.", MsgBoxStyle.OkOnly, "Reading Watch")
                 bUploading = False
@@ -561,13 +569,14 @@ New System.Globalization.CultureInfo("en-US")
                         NumDup = NumDup + 1
                         App = " " & NumDup.ToString
                     End While
-                    Dim fileWrite As FileStream = File.Create(FileName & App & ".wup")
-                    ' Content was built with "@" separators because auto upload is on. Replacing
-                    ' them with CRLF makes the file match the manual-mode layout.
-                    Content.Replace("@", vbCrLf)
-                    Dim outFile() As Byte = UTF8.GetBytes(Content.ToString)
-                    fileWrite.Write(outFile, 0, outFile.Length)
-                    fileWrite.Close()
+                    Using fileWrite As FileStream = File.Create(FileName & App & ".wup")
+                        ' Content was built with "@" separators because auto upload is on. Replacing
+                        ' them with CRLF makes the file match the manual-mode layout.
+                        Content.Replace("@", vbCrLf)
+                        Dim outFile() As Byte = UTF8.GetBytes(Content.ToString)
+                        fileWrite.Write(outFile, 0, outFile.Length)
+                        fileWrite.Close()
+                    End Using
 
                     MsgBox("File: " & FileName & App & ".wup created." & vbCrLf & "Manual upload of file is required for analysis.", MsgBoxStyle.OkOnly, "File Created")
                 Catch ex2 As Exception
@@ -619,10 +628,11 @@ New System.Globalization.CultureInfo("en-US")
                 NumDup = NumDup + 1
                 App = " " & NumDup.ToString
             End While
-            Dim fileWrite As FileStream = File.Create(FileName & App & ".wup")
-            Dim outFile() As Byte = UTF8.GetBytes(Content.ToString)
-            fileWrite.Write(outFile, 0, outFile.Length)
-            fileWrite.Close()
+            Using fileWrite As FileStream = File.Create(FileName & App & ".wup")
+                Dim outFile() As Byte = UTF8.GetBytes(Content.ToString)
+                fileWrite.Write(outFile, 0, outFile.Length)
+                fileWrite.Close()
+            End Using
 
             MsgBox("File: " & FileName & App & ".wup created." & vbCrLf & "Manual upload of file is required for analysis.", MsgBoxStyle.OkOnly, "File Created")
         Catch ex2 As Exception
@@ -658,8 +668,8 @@ doneupload:
         ReDim Data(0)
         Content.Length = 0
         CurrentFileStartDate = NowDate
-        watchinfo.StartDate = CurrentFileStartDate.ToString("MM/dd/yy")
-        watchinfo.StartTime = CurrentFileStartDate.ToString("HH:mm")
+        watchinfo.StartDate = CurrentFileStartDate.ToString("MM/dd/yy", culture)
+        watchinfo.StartTime = CurrentFileStartDate.ToString("HH:mm", culture)
         watchinfo.Epoch = 4
         If Not NoInit Then
             ' When InitWatch returns False it has already closed the reader, so no further cleanup
@@ -848,14 +858,16 @@ doneupload:
             objRegKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Talrotia", True)
             If objRegKey Is Nothing Then
                 objRegKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE", True)
-                objRegKey.CreateSubKey("Talrotia")
+                objRegKey.CreateSubKey("Talrotia").Close()
+                objRegKey.Close()
                 objRegKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Talrotia", True)
             End If
         Else
             objRegKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Talrotia", True)
             If objRegKey Is Nothing Then
                 objRegKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
-                objRegKey.CreateSubKey("Talrotia")
+                objRegKey.CreateSubKey("Talrotia").Close()
+                objRegKey.Close()
                 objRegKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Talrotia", True)
             End If
         End If
