@@ -3,6 +3,7 @@ Public Class ReportHTML
 
     Dim objDoc As mshtml.IHTMLDocument2
     Dim status As Boolean = False
+    Dim TempFile As String = Nothing
     Public Body As String
     Dim printFont As New System.Drawing.Font("Arial", 10)
 
@@ -44,13 +45,14 @@ Public Class ReportHTML
             Dim FileName As String = System.IO.Path.ChangeExtension(System.IO.Path.GetTempFileName(), "tmp")
             StrToFile("<body>" & Body & "</body>", FileName)
             AxWebBrowser.Navigate(FileName)
-            ' The browser reads the page from disk, so the temp file is deleted only after loading
-            ' completes.
+            ' The browser reads the page from disk, so the temp file is kept until the next report
+            ' replaces it or the form closes.
             While AxWebBrowser.ReadyState <> SHDocVw.tagREADYSTATE.READYSTATE_COMPLETE
                 Application.DoEvents()
             End While
             Application.DoEvents()
-            System.IO.File.Delete(FileName)
+            If TempFile IsNot Nothing Then System.IO.File.Delete(TempFile)
+            TempFile = FileName
             ' Set only when the report loaded without an exception.
             status = True
         Catch excp As Exception
@@ -81,6 +83,10 @@ Public Class ReportHTML
         End While
         ' Unlike Print, this shows the print dialog so the user picks the printer.
         AxWebBrowser.ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER)
+    End Sub
+
+    Private Sub ReportHTML_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+        If TempFile IsNot Nothing Then System.IO.File.Delete(TempFile)
     End Sub
 
     Private Sub mnuClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuClear.Click
