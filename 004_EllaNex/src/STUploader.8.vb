@@ -387,9 +387,9 @@ Partial Public Class STUploader
         Catch ex As Exception
             MsgBox("Failure connecting to uploads.example site." & vbCrLf & ex.Message, vbOKOnly + vbApplicationModal, "Connection Error")
         End Try
-        ' The default e-mail option is set again after loading, following the No Email menu
-        ' choice.
-        CurrentDefaultEmail = Not mnuNoEmail.Checked
+        ' The default e-mail option keeps the flag that showemail read from the first record, or
+        ' the No Email fallback when there is none.
+        CurrentDefaultEmail = chkAddPPDefaultEmail.Checked
         chkAddPPDefaultEmail.Checked = CurrentDefaultEmail
         mIntSelectedCol = -1
         mAltSort = False
