@@ -215,6 +215,7 @@ Public Class AX3
         ErrorMsg = ""
         ' ReadInfo sets and clears bInProcess itself, so it has to run before this method sets the
         ' flag.
+        If bInProcess Then Return False
         If Not ReadInfo(info) Then
             bInProcess = False
             Return False
