@@ -22,7 +22,7 @@ Partial Public Class SelectModifyOfficer
     ''' The last sorted column. Clicking it again flips mAltSort, and another column resets mAltSort
     ''' to False.
     ''' </summary>
-    Private mIntSelectedCol As Integer = 0
+    Private mIntSelectedCol As Integer = -1
     Private mAltSort As Boolean = False
 
     Private Sub SelectModifyOfficer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
