@@ -655,7 +655,7 @@ Partial Public Class STUploader
                             iView.SubItems.Add("")
                         End If
 
-                        iView.SubItems.Add(Schedule(CInt(dRow.Item("nSchedule"))))
+                        iView.SubItems.Add(Schedule(Math.Max(0, CInt(dRow.Item("nSchedule")))))
                         iView.SubItems.Add(Time(CInt(dRow.Item("ntime"))))
 
                         lstSTHomeDeAssign.Items.Add(iView)
