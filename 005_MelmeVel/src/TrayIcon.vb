@@ -113,7 +113,8 @@ Public Class TrayIcon
         Dim rkey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Talrotia", True)
         If rkey Is Nothing Then
             rkey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
-            rkey.CreateSubKey("Talrotia")
+            rkey.CreateSubKey("Talrotia").Close()
+            rkey.Close()
             rkey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Talrotia", True)
         End If
         ' DefaultValue is returned when the value is missing. The subkey is created first if
