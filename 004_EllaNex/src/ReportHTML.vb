@@ -18,6 +18,7 @@ Public Class ReportHTML
     Private m_PrintBitmap As Bitmap
     Private objDoc As mshtml.IHTMLDocument2
     Private status As Boolean = False
+    Private TempFile As String = Nothing
     Public Body As String
     Private printFont As New Font("Arial", 10)
 
@@ -60,14 +61,16 @@ Public Class ReportHTML
             If Body.IndexOf("<td") < 0 Then Body = Body.Replace(vbLf, "<br>")
             path = IO.Path.ChangeExtension(IO.Path.GetTempFileName, "tmp")
             StrToFile("<body>" + Body + "</body>", path)
-            ' The report is loaded from a temporary file rather than from a string, and the wait
-            ' below must finish before the file is deleted.
+            ' The report is loaded from a temporary file rather than from a string. The browser
+            ' reads it from disk, so it is kept until the next report replaces it or the form
+            ' closes.
             AxWebBrowser.Navigate(path)
             Do While AxWebBrowser.ReadyState <> SHDocVw.tagREADYSTATE.READYSTATE_COMPLETE
                 Application.DoEvents()
             Loop
             Application.DoEvents()
-            IO.File.Delete(path)
+            If TempFile IsNot Nothing Then IO.File.Delete(TempFile)
+            TempFile = path
             ' status becomes True only after a load that completed without error.
             status = True
         Catch ex As Exception
@@ -103,6 +106,10 @@ Public Class ReportHTML
         ' The menu path shows the print dialog so the user can choose a printer.
         AxWebBrowser.ExecWB(SHDocVw.OLECMDID.OLECMDID_PRINT, SHDocVw.OLECMDEXECOPT.OLECMDEXECOPT_PROMPTUSER)
 
+    End Sub
+
+    Private Sub ReportHTML_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+        If TempFile IsNot Nothing Then IO.File.Delete(TempFile)
     End Sub
 
     Private Sub mnuClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuClear.Click
