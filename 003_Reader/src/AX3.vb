@@ -419,8 +419,8 @@ Public Class AX3
             ' Only the ByRef results are kept, so sDate and eDate carry no seconds.
             cnvDate(nStart, sDate)
             cnvDate(nEndFraction, eDate)
-            Info.StartDate = sDate.ToString("MM/dd/yy")
-            Info.StartTime = sDate.ToString("HH:mm")
+            Info.StartDate = sDate.ToString("MM/dd/yy", Globalization.CultureInfo.InvariantCulture)
+            Info.StartTime = sDate.ToString("HH:mm", Globalization.CultureInfo.InvariantCulture)
         Catch ex As Exception
             nErrCount += 1
             AddErrorMsg("ERROR: Bad start date")

@@ -805,8 +805,8 @@ Partial Public Class Spectrum
     Private Sub FillWatchInfo(ByVal info As WatchInfo)
         Try
             With info
-                .StartDate = DateAndTime.Now.ToString("MM/dd/yy")
-                .StartTime = DateAndTime.Now.ToString("HH:mm")
+                .StartDate = DateAndTime.Now.ToString("MM/dd/yy", CultureInfo.InvariantCulture)
+                .StartTime = DateAndTime.Now.ToString("HH:mm", CultureInfo.InvariantCulture)
                 .Battery = DateAndTime.Now.ToString("MM/dd/yyyy")
                 .Age = Subject.Age
                 ' Reverse of the 15 s scaling used in Configure: 60 s gives Epoch 4.
@@ -830,8 +830,8 @@ Partial Public Class Spectrum
                 End If
                 .Battery = Logger.BatteryDate.ToString("MM/dd/yyyy")
                 ' Stored in GMT on the watch and shown here in local time.
-                .StartDate = Logger.StartTimeGMT.ToLocalTime.ToString("MM/dd/yy")
-                .StartTime = Logger.StartTimeGMT.ToLocalTime.ToString("HH:mm")
+                .StartDate = Logger.StartTimeGMT.ToLocalTime.ToString("MM/dd/yy", CultureInfo.InvariantCulture)
+                .StartTime = Logger.StartTimeGMT.ToLocalTime.ToString("HH:mm", CultureInfo.InvariantCulture)
 
             End With
 

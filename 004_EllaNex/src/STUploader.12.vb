@@ -492,11 +492,11 @@ Partial Public Class STUploader
             End Try
         End If
 
-        ' The next recording is stamped with server time, not the watch clock. With a format
-        ' string, '/' becomes the current culture's date separator.
+        ' The next recording is stamped with server time, not the watch clock. The en-US culture
+        ' keeps '/' as the date separator whatever the machine's settings.
         CurrentFileStartDate = NowDate
-        watchinfo.StartDate = CurrentFileStartDate.ToString("MM/dd/yy")
-        watchinfo.StartTime = CurrentFileStartDate.ToString("HH:mm")
+        watchinfo.StartDate = CurrentFileStartDate.ToString("MM/dd/yy", culture)
+        watchinfo.StartTime = CurrentFileStartDate.ToString("HH:mm", culture)
 
 
         'Puts the watch back to dangling
@@ -623,7 +623,7 @@ Partial Public Class STUploader
                     Application.DoEvents()
                     ' The start date is sent in 12-hour form with an AM/PM designator, so 14:05 is
                     ' sent as "02:05PM".
-                    If Not Services.AssignWatch(KV_USER, KV_PWD, CurrentSubjectID, CurrentUnitID, CurrentFileStartDate.ToString("MM/dd/yy hh:mmtt")) Then
+                    If Not Services.AssignWatch(KV_USER, KV_PWD, CurrentSubjectID, CurrentUnitID, CurrentFileStartDate.ToString("MM/dd/yy hh:mmtt", culture)) Then
                         MsgBox("Cannot assign Watch to subject." & vbCrLf & "Contact TalroTia Customer Service.", MsgBoxStyle.OkOnly, "Error")
                         Return False
                     End If

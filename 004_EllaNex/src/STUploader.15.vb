@@ -812,7 +812,7 @@ Partial Public Class STUploader
             CurrentFileStartDate = GetServerDate()
             tbAssignWatchProgress.Text = "Assigning Watch To Subject ..."
             Application.DoEvents()
-            If Not Services.AssignWatch(KV_USER, KV_PWD, CurrentSubjectID, CurrentUnitID, CurrentFileStartDate.ToString("MM/dd/yy hh:mmtt")) Then
+            If Not Services.AssignWatch(KV_USER, KV_PWD, CurrentSubjectID, CurrentUnitID, CurrentFileStartDate.ToString("MM/dd/yy hh:mmtt", culture)) Then
                 tbAssignWatchProgress.Text = "Assigning Watch Failed"
                 MsgBox("Cannot assign Watch to subject." & vbCrLf & "Contact TalroTia Customer Service.", MsgBoxStyle.OkOnly, "Error")
                 bUploading = False
@@ -820,8 +820,8 @@ Partial Public Class STUploader
             End If
             watchinfo.SubjectID = watchinfo.UnitID
             watchinfo.Epoch = 4
-            watchinfo.StartDate = CurrentFileStartDate.ToString("MM/dd/yy")
-            watchinfo.StartTime = CurrentFileStartDate.ToString("HH:mm")
+            watchinfo.StartDate = CurrentFileStartDate.ToString("MM/dd/yy", culture)
+            watchinfo.StartTime = CurrentFileStartDate.ToString("HH:mm", culture)
             tbAssignWatchProgress.Text = "Configuring Watch ..."
             Application.DoEvents()
             While Not ReadWatch.ConfigureAndStartWatch(watchinfo)
