@@ -139,10 +139,16 @@ Public Class EllaNexReportTests
         Dim r = Application.OpenForms.OfType(Of Reports).Single()
         r.lstReports.SelectedIndex = r.lstReports.Items.IndexOf("Officer Caseload")
         Answer(Sub(d)
-                   CType(d, GetOfficerArg).cbOfficers.SelectedValue = officer
-                   Click(CType(d, GetOfficerArg).btnSelect)
+                   Dim g = CType(d, GetOfficerArg)
+                   ' Text that names no officer leaves no choice (on Windows typing it does so); Select refuses it.
+                   g.cbOfficers.SelectedIndex = -1
+                   g.cbOfficers.Text = "Nobody"
+                   Click(g.btnSelect)
+                   g.cbOfficers.SelectedValue = officer
+                   Click(g.btnSelect)
                End Sub)
         Click(r.cmdDisplay)
+        Assert.True(Said("Select Officer: Please select an officer from the list."))
         Assert.Contains("Reed, Ann</td><td>" & s & "<", f.frmreporthtml.Body)
     End Sub
 

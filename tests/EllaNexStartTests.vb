@@ -159,4 +159,26 @@ Public Class EllaNexStartTests
         Assert.Equal({"MsgBox Cannot Validate", "Access"}, seen)
         Assert.True(stillAsking)
     End Sub
+
+    <Fact>
+    Public Sub CancelAtTheAccessPasswordEndsTheProgram()
+        Using key = Registry.LocalMachine.OpenSubKey("SOFTWARE", True).CreateSubKey("Talrotia")
+            key.SetValue("Access", Common.Hash(Password))
+            key.SetValue("User", "admin@example.com")
+            key.SetValue("Pwd", "secret1")
+        End Using
+        ' Cancel ends the process, so the program runs in one of its own, on this registry.
+        Using p = Process.Start(New ProcessStartInfo("mono", $"""{Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "EllaNex.exe")}""") With {.UseShellExecute = False})
+            Dim xdotool = Sub(args As String) Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False}).WaitForExit()
+            For i = 1 To 100
+                If p.WaitForExit(200) Then Exit For
+                ' With no stand-in at the configured address the login is refused first.
+                xdotool("search --name ""^Cannot Validate$"" key --window %1 Return")
+                xdotool("search --name ""^Enter Security Password$"" key --window %1 Escape")
+            Next
+            Dim ended = p.HasExited
+            If Not ended Then p.Kill()
+            Assert.True(ended)
+        End Using
+    End Sub
 End Class

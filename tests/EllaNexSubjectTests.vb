@@ -319,6 +319,29 @@ Public Class EllaNexSubjectTests
     End Sub
 
     <Fact>
+    Public Sub Subjects_AddNew_AConflictingDayAddsNoneOfTheDaysChecked()
+        FillNew("AN4")
+        Answer(Press(Of LifeStyle)(Function(l) l.btnDone, Sub(l) l.btnAddFR.PerformClick()),
+               Sub(d)
+                   ' A fixed test inside the same day's random window conflicts with it; Accept again without it.
+                   Dim r = CType(d, LifeStyleFR)
+                   r.chkMonRT.Checked = True
+                   r.chkMonFT.Checked = True
+                   r.dtpRTStart.Value = Today.AddHours(10)
+                   r.dtpRTEnd.Value = Today.AddHours(12)
+                   r.dtpFT.Value = Today.AddHours(11)
+                   r.btnAccept.PerformClick()
+                   r.chkMonFT.Checked = False
+                   r.btnAccept.PerformClick()
+               End Sub)
+        f.btnAddLifeStyle.PerformClick()
+        f.btnAddSubject.PerformClick()
+        Dim id = CInt(Subject("AN4")!nSubjectID)
+        Assert.Contains("Conflict", Seen)
+        Assert.Equal({1}, Table("LifeStyle").Where(Function(x) CInt(x!nSubjectID) = id).Select(Function(x) CInt(x!nType)).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub Subjects_AddNew_MedicationsRefusesAnEmptyChoice()
         f.mnuAddNewSubject.PerformClick()
         Answer(Press(Of IntakeWorksheet)(Function(x) x.btnCancel, Sub(x)
@@ -419,6 +442,12 @@ Public Class EllaNexSubjectTests
         f.mnuModifySubject.PerformClick()
         f.btnModEnd.PerformClick()
         Assert.Equal("MK1", f.tbModSubject.Text)
+        ' With the service out of reach the dialog closes after its message, so no setting is kept.
+        Services.Url = "http://127.0.0.1:1/UploadService.asmx"
+        f.btnModKiosk.PerformClick()
+        Services.Url = svc.Url
+        Assert.Equal({"TalroTia Kiosk", "Connection Error"}, Seen)
+        Assert.False(bSTKiosk)
         Answer(Press(Of STKiosk)(Function(k) k.btnDone, Sub(k) k.chkWatch.Checked = True))
         f.btnModKiosk.PerformClick()
         f.btnModSubject.PerformClick()
