@@ -26,14 +26,14 @@ Public Class AX3
     ''' </summary>
     Private Accel As New ArrayList
     Private Temp As New ArrayList
-    Protected WithEvents ResposeTimer As Timers.Timer
+    Protected WithEvents ResponseTimer As Timers.Timer
     Protected TaskCompleted As New AutoResetEvent(False)
 #End Region
 
     '--This is called when waiting for the watch with the watch already hooked up
-    Public Function WaitForDeviceOrCancel(ByRef ownwer As Object, ByRef prompt As String, ByVal style As MsgBoxStyle, ByRef title As String) As MsgBoxResult
+    Public Function WaitForDeviceOrCancel(ByRef owner As Object, ByRef prompt As String, ByVal style As MsgBoxStyle, ByRef title As String) As MsgBoxResult
         Dim answer As MsgBoxResult = MsgBoxResult.Retry
-        Dim mbox As New ThreadedCenteredMessageBox.ThreadedCenteredMessageBox(ownwer)
+        Dim mbox As New ThreadedCenteredMessageBox.ThreadedCenteredMessageBox(owner)
         ' If the watch is already detected, the box is never shown and Retry is returned.
         ' Otherwise the box repeats until the watch appears or the user picks something other than
         ' Retry.
@@ -45,7 +45,7 @@ Public Class AX3
 
     Public Sub DeviceIDCallback(ByVal reference As IntPtr, ByVal mdeviceid As Integer, ByVal status As Integer)
         ' Any status other than 1 counts as removed. Set wakes the wait in OpenReader.
-        devicePluggedIn = CBool(IIf(status = 1, True, False))
+        devicePluggedIn = (status = 1)
         Console.WriteLine("devicePluggedIn " & devicePluggedIn.ToString)
         TaskCompleted.Set()
     End Sub
@@ -194,11 +194,11 @@ Public Class AX3
                 reading = 0 : temperature = 0
                 Return False
             End If
-            ' Reports the mean movement of the minute scaled by 10000 and capped at 32767. For
+            ' Reports the mean movement of the minute scaled by 10000 and capped at Short.MaxValue. For
             ' example, a mean of 0.35 gives 3500.
             reading = CInt(avg * 10000 / idxSample)
-            If reading > 32767 Then
-                reading = 32767
+            If reading > Short.MaxValue Then
+                reading = Short.MaxValue
             End If
             temperature = CInt(temperature / idxSample)
             idxSample = 0
@@ -430,7 +430,7 @@ Public Class AX3
         Info.SubjectID = "X" & nDeviceID(0).ToString("0000#")
         Info.Age = 99
         Info.Gender = "M" : Info.Epoch = 4
-        Info.Battery = CDate(Now()).ToString("MM/dd/yy") : Info.WatchType = "X"
+        Info.Battery = Now.ToString("MM/dd/yy") : Info.WatchType = "X"
         Info.SerialNumber = nDeviceID(0).ToString("0000#")
 
 
@@ -509,9 +509,9 @@ Public Class AX3
     End Function
 
 
-    Private Sub ResposeTimer_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles ResposeTimer.Elapsed
+    Private Sub ResponseTimer_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles ResponseTimer.Elapsed
         ' Disabling the timer is what ends the wait loop in OpenReader.
-        ResposeTimer.Enabled = False
+        ResponseTimer.Enabled = False
     End Sub
 #Region "Dispose Pattern Implementation"
 
@@ -573,12 +573,12 @@ Public Class AX3
             Return False
         End If
         If devicePluggedIn Then Return True
-        ResposeTimer = New Timers.Timer
-        ResposeTimer.Interval = 500
-        ResposeTimer.Start()
+        ResponseTimer = New Timers.Timer
+        ResponseTimer.Interval = 500
+        ResponseTimer.Start()
         Do
-        Loop Until ((TaskCompleted.WaitOne(100) = True) Or (ResposeTimer.Enabled = False))
-        ResposeTimer.Stop()
+        Loop Until ((TaskCompleted.WaitOne(100) = True) Or (ResponseTimer.Enabled = False))
+        ResponseTimer.Stop()
         Return devicePluggedIn
     End Function
     '-----------------------------------------------------------------------
@@ -781,7 +781,7 @@ Public Class AX3
     ''' </summary>
     Public Sub CancelFlag(ByVal val As Boolean)
         ErrorMsg = ""
-        If CInt(nDeviceID(0)) >= 0 Then
+        If nDeviceID(0) >= 0 Then
             OmApiNet.OmApi.OmCancelDownload(nDeviceID(0))
         End If
     End Sub
