@@ -137,7 +137,7 @@ Partial Public Class Spectrum
     Public Function ReadDataUnCompressed(ByRef WatchInfo As WatchInfo, ByRef nArray() As Integer, ByRef nCount As Integer) As Boolean
         Dim nTime As Integer
         Dim bFirstTime As Boolean
-        Dim FixFirstActivity As Integer
+        Dim nKept As Integer
 
         ' ReadInfo takes and releases bInProcess itself, so it must run before the flag is set
         ' here.
@@ -190,7 +190,7 @@ Partial Public Class Spectrum
         FillWatchInfo(WatchInfo)
 
         Try
-            FixFirstActivity = 0
+            nKept = 0
             If Logger.ActivityArray Is Nothing OrElse Logger.ActivityArray.Length = 0 Then
                 nCount = 0
                 ReDim nArray(nCount)
@@ -203,9 +203,9 @@ Partial Public Class Spectrum
             ' Negative samples are dropped and the rest closed up, e.g. 5, -1, 7 gives nArray 5, 7
             ' with nCount 2.
             For Each item In Logger.ActivityArray
-                nArray(FixFirstActivity) = CInt(item)
-                If nArray(FixFirstActivity) >= 0 Then
-                    FixFirstActivity = FixFirstActivity + 1
+                nArray(nKept) = CInt(item)
+                If nArray(nKept) >= 0 Then
+                    nKept = nKept + 1
                 Else
                     nCount -= 1
                 End If
@@ -234,7 +234,7 @@ Partial Public Class Spectrum
     ''' </summary>
     Public Function ReadDataChannel(ByVal Channel As Integer, ByRef info As WatchInfo, ByRef nArray() As Single, ByRef nCount As Integer) As Boolean
         Dim ind As Integer
-        Dim FixFirstActivity As Integer
+        Dim nKept As Integer
 
         If bInProcess Then
             Return False
@@ -242,7 +242,7 @@ Partial Public Class Spectrum
             bInProcess = True
         End If
         Try
-            FixFirstActivity = 0
+            nKept = 0
             If Logger.ActivityArray Is Nothing OrElse Logger.ActivityArray.Length = 0 Then
                 nCount = 0
                 ReDim nArray(nCount)
@@ -256,9 +256,9 @@ Partial Public Class Spectrum
                     ReDim nArray(nCount - 1)
 
                     For Each item In Logger.ActivityArray
-                        nArray(FixFirstActivity) = CInt(item)
-                        If nArray(FixFirstActivity) >= 0 Then
-                            FixFirstActivity = FixFirstActivity + 1
+                        nArray(nKept) = CInt(item)
+                        If nArray(nKept) >= 0 Then
+                            nKept = nKept + 1
                         Else
                             nCount -= 1
                         End If
@@ -275,13 +275,13 @@ Partial Public Class Spectrum
                     ' dropped together with its activity sample.
                     For Each item In Logger.WristStatusArray
                         ' Stops once every slot is filled.
-                        If FixFirstActivity >= nArray.Length Then
+                        If nKept >= nArray.Length Then
                             Exit For
                         End If
                         Dim act As Object = Logger.ActivityArray(ind)
                         If CInt(act) >= 0 Then
-                            nArray(FixFirstActivity) = CInt(item)
-                            FixFirstActivity = FixFirstActivity + 1
+                            nArray(nKept) = CInt(item)
+                            nKept = nKept + 1
                         Else
                             nCount -= 1
                         End If
