@@ -346,9 +346,9 @@ New System.Globalization.CultureInfo("en-US")
 
         ' Whole hours only, minutes dropped: 2 days 12 h 59 min counts as 60 and is refused, while
         ' 2 days 13 h counts as 61 and passes. Setting Debugging skips this check.
-        Dim ticks As TimeSpan = NowDate.Subtract(CurrentFileStartDate)
+        Dim dataSpan As TimeSpan = NowDate.Subtract(CurrentFileStartDate)
 
-        If (ticks.Days * 24 + ticks.Hours) <= 60 And Not Debugging Then
+        If (dataSpan.Days * 24 + dataSpan.Hours) <= 60 And Not Debugging Then
             MsgBox("Cannot upload when less than 60 hours of data." & vbCrLf & _
                    "Remove Watch from reader.", MsgBoxStyle.OkOnly, "Schedule Error")
             bUploading = False
@@ -561,7 +561,7 @@ New System.Globalization.CultureInfo("en-US")
                     Dim NumDup As Integer = 0
                     Dim App As String = ""
                     ' This is an ASCII encoder. Characters outside ASCII are written as '?'.
-                    Dim UTF8 As New System.Text.ASCIIEncoding()
+                    Dim asciiEncoding As New System.Text.ASCIIEncoding()
                     ' Adds " 1", " 2", and so on until the name is unused: base.wup, base 1.wup,
                     ' base 2.wup. The time uses HHmm without a colon because ':' is not allowed in
                     ' file names.
@@ -573,7 +573,7 @@ New System.Globalization.CultureInfo("en-US")
                         ' Content was built with "@" separators because auto upload is on. Replacing
                         ' them with CRLF makes the file match the manual-mode layout.
                         Content.Replace("@", vbCrLf)
-                        Dim outFile() As Byte = UTF8.GetBytes(Content.ToString)
+                        Dim outFile() As Byte = asciiEncoding.GetBytes(Content.ToString)
                         fileWrite.Write(outFile, 0, outFile.Length)
                         fileWrite.Close()
                     End Using
@@ -623,13 +623,13 @@ New System.Globalization.CultureInfo("en-US")
             FileName = KV_DIRECTORY & FileName
             Dim NumDup As Integer = 0
             Dim App As String = ""
-            Dim UTF8 As New System.Text.ASCIIEncoding()
+            Dim asciiEncoding As New System.Text.ASCIIEncoding()
             While File.Exists(FileName & App & ".wup")
                 NumDup = NumDup + 1
                 App = " " & NumDup.ToString
             End While
             Using fileWrite As FileStream = File.Create(FileName & App & ".wup")
-                Dim outFile() As Byte = UTF8.GetBytes(Content.ToString)
+                Dim outFile() As Byte = asciiEncoding.GetBytes(Content.ToString)
                 fileWrite.Write(outFile, 0, outFile.Length)
                 fileWrite.Close()
             End Using
