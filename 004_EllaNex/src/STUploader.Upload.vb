@@ -289,11 +289,10 @@ Partial Public Class STUploader
         lblUploadWatchProgress.Text = "Checking Schedule ..."
         Application.DoEvents()
 
-        Dim dif As New System.TimeSpan
-        dif = NowDate.Subtract(CurrentFileStartDate)
+        Dim dataSpan As TimeSpan = NowDate.Subtract(CurrentFileStartDate)
         ' Only whole hours count and minutes are dropped. A span of 2 days 12 h 59 min gives 60
         ' and is refused, while 2 days 13 h gives 61 and passes. No60Hour skips this check.
-        If dif.Days * 24 + dif.Hours <= 60 AndAlso Not No60Hour Then
+        If dataSpan.Days * 24 + dataSpan.Hours <= 60 AndAlso Not No60Hour Then
             MsgBox("Cannot upload when less than 60 hours of data." & vbCrLf & "Remove Watch from reader.", MsgBoxStyle.OkOnly, "Schedule Error")
             ClearFrames()
             bUploading = False
@@ -424,28 +423,28 @@ Partial Public Class STUploader
 
                     ServerId = CurrentSubject.Trim & " " & NowDate.ToString("dd-MMM-yyyy HHmm")
 
-                    Dim audit_strDataFileName As String = KV_DIRECTORY & ServerId
-                    Dim audit_nCount As Integer = 0
-                    Dim audit_strPostfix As String = ""
-                    Dim audit_encoding As New ASCIIEncoding()
+                    Dim strDataFileName As String = KV_DIRECTORY & ServerId
+                    Dim nDuplicate As Integer = 0
+                    Dim strPostfix As String = ""
+                    Dim asciiEncoding As New ASCIIEncoding()
 
                     ' Picks the first free name: "name.wup", then "name 1.wup", then "name 2.wup",
                     ' and so on.
-                    While File.Exists(audit_strDataFileName & audit_strPostfix & ".wup")
-                        audit_nCount += 1
-                        audit_strPostfix = " " & audit_nCount.ToString
+                    While File.Exists(strDataFileName & strPostfix & ".wup")
+                        nDuplicate += 1
+                        strPostfix = " " & nDuplicate.ToString
                     End While
-                    Using audit_fs As FileStream = File.Create(audit_strDataFileName & audit_strPostfix & ".wup")
+                    Using fs As FileStream = File.Create(strDataFileName & strPostfix & ".wup")
 
                         ' '@' markers in sb become line breaks in the file.
                         sb.Replace("@", vbCrLf)
 
                         ' ASCIIEncoding writes '?' for any character outside 7-bit ASCII.
-                        Dim audit_info As Byte() = audit_encoding.GetBytes(sb.ToString)
-                        audit_fs.Write(audit_info, 0, audit_info.Length)
-                        audit_fs.Close()
+                        Dim fileBytes As Byte() = asciiEncoding.GetBytes(sb.ToString)
+                        fs.Write(fileBytes, 0, fileBytes.Length)
+                        fs.Close()
                     End Using
-                    MsgBox("File: " & audit_strDataFileName & audit_strPostfix & ".wup created." & vbCrLf & _
+                    MsgBox("File: " & strDataFileName & strPostfix & ".wup created." & vbCrLf & _
                     "Manual upload of file is required for analysis.", MsgBoxStyle.OkOnly, "File Created")
 
                 Catch ex2 As Exception
@@ -465,22 +464,22 @@ Partial Public Class STUploader
 
                 ServerId = CurrentSubject.Trim & " " & NowDate.ToString("dd-MMM-yyyy HHmm")
 
-                Dim audit_strDataFileName As String = KV_DIRECTORY & ServerId
-                Dim audit_nCount As Integer = 0
-                Dim audit_strPostfix As String = ""
-                Dim audit_encoding As New ASCIIEncoding()
+                Dim strDataFileName As String = KV_DIRECTORY & ServerId
+                Dim nDuplicate As Integer = 0
+                Dim strPostfix As String = ""
+                Dim asciiEncoding As New ASCIIEncoding()
 
-                While File.Exists(audit_strDataFileName & audit_strPostfix & ".wup")
-                    audit_nCount += 1
-                    audit_strPostfix = " " & audit_nCount.ToString
+                While File.Exists(strDataFileName & strPostfix & ".wup")
+                    nDuplicate += 1
+                    strPostfix = " " & nDuplicate.ToString
                 End While
-                Using audit_fs As FileStream = File.Create(audit_strDataFileName & audit_strPostfix & ".wup")
+                Using fs As FileStream = File.Create(strDataFileName & strPostfix & ".wup")
 
-                    Dim audit_info As Byte() = audit_encoding.GetBytes(sb.ToString)
-                    audit_fs.Write(audit_info, 0, audit_info.Length)
-                    audit_fs.Close()
+                    Dim fileBytes As Byte() = asciiEncoding.GetBytes(sb.ToString)
+                    fs.Write(fileBytes, 0, fileBytes.Length)
+                    fs.Close()
                 End Using
-                MsgBox("File: " & audit_strDataFileName & audit_strPostfix & ".wup created." & vbCrLf & _
+                MsgBox("File: " & strDataFileName & strPostfix & ".wup created." & vbCrLf & _
                 "Manual upload of file is required for analysis.", MsgBoxStyle.OkOnly, "File Created")
 
             Catch ex2 As Exception
