@@ -804,8 +804,6 @@ retry:
 
     Private Function OpenPort(ByVal nPort As Integer, ByVal Baud As Integer, ByVal bflag As Boolean) As Boolean
 
-        Dim s As String
-
 
         ' Every public method opens and closes the port around its work. A path that left it open
         ' would make the next OpenPort throw.
@@ -836,7 +834,7 @@ retry:
             ' only the port itself is tested.
             If bflag = True Then
                 ClearBuffer()
-                s = GetResponse()
+                GetResponse()
             End If
 
             Return True

@@ -301,8 +301,7 @@ Module Common
             s = s & listemail.Trim & ";"
         Next
 
-        s = s.TrimEnd(d)
-        Return s
+        Return s.TrimEnd(d)
 
     End Function
 

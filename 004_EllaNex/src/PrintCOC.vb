@@ -369,7 +369,7 @@ Public Class PrintCOC
                     ' SubItems(3) is the hidden nSubjectID column in create mode, so this index
                     ' must follow the column order built in LoadCOC. The name is sent as "Last,
                     ' First", and a non-numeric ID makes CInt throw into the catch below.
-                    If Not Common.Services.CreateCOC(Common.KV_USER, Common.KV_PWD, CInt(lsvItem.SubItems(3).Text), CType(lsvItem.SubItems(1).Text.Trim() & ", " & lsvItem.SubItems(2).Text.Trim(), String), strReason, byteContent, byteLabels) Then
+                    If Not Common.Services.CreateCOC(Common.KV_USER, Common.KV_PWD, CInt(lsvItem.SubItems(3).Text), lsvItem.SubItems(1).Text.Trim() & ", " & lsvItem.SubItems(2).Text.Trim(), strReason, byteContent, byteLabels) Then
                         MsgBox("Could not create COC form.", MsgBoxStyle.Exclamation)
                         Exit Sub
                     End If
