@@ -559,10 +559,10 @@ Public Class Actiwatch
         Dim nSkip As Integer = 0
         Dim nRetries As Integer = 0
         Dim bytarray2() As Byte
-        Dim skipsum As Long
+        Dim pageSum As Long
         Dim nSkipbytes As Integer
         Dim nStartingIndex As Integer
-        Dim nEndingIndex As Integer
+        Dim nByteIndex As Integer
 
         If Cancel Then Return False
 
@@ -612,14 +612,14 @@ retry:
                 m_CommPort.Settings = "4800,n,8,1"
                 m_CommPort.InputMode = MSCommLib.InputModeConstants.comInputModeBinary
 
-                skipsum = 0
-                Dim nSum As Integer
-                For nSum = 0 To 15
+                pageSum = 0
+                Dim nBlock As Integer
+                For nBlock = 0 To 15
 
                     ' For watch types 96 and up ("F98" gives 98, "V96" gives 96, "F63" gives 63),
                     ' the 16th block of a page carries 2 extra checksum bytes, so it is read as
                     ' 258 bytes.
-                    If (CInt(WatchType.Substring(1, 2)) >= 96 And nSum = 15) Then
+                    If (CInt(WatchType.Substring(1, 2)) >= 96 And nBlock = 15) Then
                         nSkip = 2
                         bytarray2 = New Byte(255 + 2) {}
                     Else
@@ -632,7 +632,7 @@ retry:
 
                     Dim i As Integer = 0
                     ' Ticks are 100 ns, so each 256-byte block gets 30 seconds before a timeout.
-                    Dim skiptime As Long = Now.Ticks + 30 * 10000000
+                    Dim blockDeadline As Long = Now.Ticks + 30 * 10000000
                     Do
                         If m_CommPort.InBufferCount > 0 Then
                             Dim bytInput() As Byte
@@ -644,8 +644,8 @@ retry:
                             Next
                         End If
 
-                    Loop While (skiptime >= Now.Ticks AndAlso i < 256 + nSkip)
-                    If skiptime < Now.Ticks Then
+                    Loop While (blockDeadline >= Now.Ticks AndAlso i < 256 + nSkip)
+                    If blockDeadline < Now.Ticks Then
                         Throw New Exception("Timeout Error.")
                     End If
 
@@ -665,11 +665,11 @@ retry:
 
                     ' Stops before the trailing checksum bytes, so they never become samples. It
                     ' also stops once SampleCount samples are stored.
-                    For nEndingIndex = nStartingIndex To i - 1 - nSkip
+                    For nByteIndex = nStartingIndex To i - 1 - nSkip
                         If nCount > SampleCount - 1 Then
                             Exit For
                         End If
-                        bytArray(nCount) = bytarray2(nEndingIndex)
+                        bytArray(nCount) = bytarray2(nByteIndex)
                         nCount = nCount + 1
                     Next
 
@@ -680,7 +680,7 @@ retry:
                         Do
                             ' Sums only indices 0..255 of each block, so the checksum bytes at 256
                             ' and 257 are left out of their own sum.
-                            skipsum = skipsum + bytarray2(nSkipbytes)
+                            pageSum = pageSum + bytarray2(nSkipbytes)
                             nSkipbytes = nSkipbytes + 1
                         Loop While nSkipbytes <= 255
                     End If
@@ -696,10 +696,10 @@ retry:
                 ' the low 16 bits of the sum of all 4096 data bytes of the page. For example, a
                 ' sum of 0x12345 must match the bytes 0x23, 0x45.
                 If nSkip Then
-                    Dim skipsum13 As Integer = skipsum And &HFFFF
+                    Dim pageSum16 As Integer = pageSum And &HFFFF
                     ' &H100& is a Long literal, so the product is computed as Long.
-                    Dim skip = bytarray2(&H100) * &H100& + bytarray2(&H101)
-                    If skipsum13 <> skip Then
+                    Dim pageChecksum = bytarray2(&H100) * &H100& + bytarray2(&H101)
+                    If pageSum16 <> pageChecksum Then
                         nRetries = nRetries + 1
                         If nRetries > 5 Then
                             bytarray2 = New Byte(0) {}
