@@ -77,6 +77,15 @@ Public Class ActiWatchTests
         Assert.InRange(info.SampleCount, 60, 61)
         Dim start = Date.ParseExact(info.StartDate & " " & info.StartTime, "MM/dd/yy HH:mm", En)
         Assert.InRange((Now - start).TotalMinutes, 60, 62)
+        ' A day-first locale reads the same mm/dd/yy battery date.
+        Dim before = Thread.CurrentThread.CurrentCulture
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("en-GB")
+        Try
+            Assert.True(rd.ReadInfo(info), rd.GetErrorMsg())
+            Assert.Equal(150, info.BatteryLife)
+        Finally
+            Thread.CurrentThread.CurrentCulture = before
+        End Try
     End Sub
 
     ''' <summary>Bytes go through the compression table: 0-32 step 1, then the step grows by 1 every 32; 254 marks -32767;

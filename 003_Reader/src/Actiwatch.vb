@@ -1072,7 +1072,7 @@ retry:
                     Try
                         ' BatteryLife is 180 plus the days from now to the battery date. A battery
                         ' date 30 days ago gives 150, and an unparseable date gives 180.
-                        .BatteryLife = 180 + CDate(.Battery).Subtract(Now).Days
+                        .BatteryLife = 180 + System.DateTime.Parse(.Battery, ei, Globalization.DateTimeStyles.NoCurrentDateDefault).Subtract(Now).Days
                     Catch
                         .BatteryLife = 180
                     End Try
@@ -1081,7 +1081,7 @@ retry:
 
                 Try
                     Dim t As Date = System.DateTime.Parse(.Battery, ei, Globalization.DateTimeStyles.NoCurrentDateDefault)
-                    .BatteryLife = 180 + CDate(.Battery).Subtract(Now).Days
+                    .BatteryLife = 180 + t.Subtract(Now).Days
                 Catch ex As Exception
                     bParseError = True
                     .BatteryLife = 180
